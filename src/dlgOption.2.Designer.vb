@@ -1,0 +1,53 @@
+Partial Class dlgOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents txtEscapeExt_4 As TextBox
+    Friend WithEvents txtEscapeExt_3 As TextBox
+    Friend WithEvents txtEscapeExt_2 As TextBox
+    Friend WithEvents txtEscapeExt_1 As TextBox
+    Friend WithEvents txtEscapeExt_0 As TextBox
+    Friend WithEvents txtEscapeExt_9 As TextBox
+    Friend WithEvents txtEscapeExt_8 As TextBox
+    Friend WithEvents txtEscapeExt_7 As TextBox
+    Friend WithEvents txtEscapeExt_6 As TextBox
+    Friend WithEvents txtEscapeExt_5 As TextBox
+    Friend WithEvents txtEscapeExt_11 As TextBox
+    Friend WithEvents txtEscapeExt_10 As TextBox
+    Friend WithEvents btnAddReg As Button
+    Friend WithEvents btnDeleteReg As Button
+    Friend WithEvents lblUsage2 As Label
+    Friend WithEvents chkLimit As CheckBox
+    Friend WithEvents txtLimit As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents txtCaption_2 As TextBox
+    Friend WithEvents txtCaption_1 As TextBox
+    Friend WithEvents txtCaption_0 As TextBox
+    Friend WithEvents pctHelp As PictureBox
+    Friend WithEvents pctHelp1 As PictureBox
+    Friend WithEvents pctHelp0 As PictureBox
+    Friend WithEvents tabPathmask As TabPage
+    Friend WithEvents txtMask_9 As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents txtMask_8 As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents txtMask_7 As TextBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents txtMask_6 As TextBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents txtMask_5 As TextBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents txtMask_4 As TextBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents txtMask_3 As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents txtMask_2 As TextBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents txtMask_1 As TextBox
+    Friend WithEvents Label40 As Label
+    Friend WithEvents txtMask_0 As TextBox
+End Class
