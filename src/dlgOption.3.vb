@@ -84,6 +84,8 @@ Partial Public Class dlgOption
         txtEscapeExt_7.Text = appSettings.EscapeExtension7
         txtEscapeExt_8.Text = appSettings.EscapeExtension8
         txtEscapeExt_9.Text = appSettings.EscapeExtension9
+        txtEscapeExt_10.Text = appSettings.EscapeExtension10
+        txtEscapeExt_11.Text = appSettings.EscapeExtension11
 
 
         'タイムスタンプ保存日時タイトル表示

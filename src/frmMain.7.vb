@@ -115,7 +115,7 @@ Partial Public Class frmMain
 								' All date and time filters test the last write time.
 								If chkDay.Checked Then
 									'日付指定だった場合
-									If Format(dtmCreationTime, "yyyy/MM/dd") <> DateFilter_Day.Text Then
+									If Format(dtmCreationTime, "yyyy/MM/dd") <> Format(DateFilter_Day.Value, "yyyy/MM/dd") Then
 										'日付が一致しない場合
 										bFileMatch = True
 									End If

@@ -61,6 +61,31 @@ Partial Public Class frmMain
         HelpTopicOpen()
     End Sub
 
+    Private Sub mItemAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemAbout.Click
+        ' バージョン情報は frmMain のアイコンを使うので Owner に frmMain を渡す
+        With New frmAbout
+            .ShowDialog(Me)
+            .Dispose()
+        End With
+    End Sub
+
+    Private Sub mItemOption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemOption.Click
+        ' 詳細設定は保存時に Owner の frmMain へ設定を反映する
+        With New dlgOption
+            .ShowDialog(Me)
+            .Dispose()
+        End With
+    End Sub
+
+    Private Sub mItemClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mItemSetWidth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemSetWidth.Click, mItemPos.Click
+        ' 列幅自動調節・ウィンドウ位置保存の切替.終了時に保存される
+        CType(sender, MenuItem).Checked = Not CType(sender, MenuItem).Checked
+    End Sub
+
 
 #End Region
 
@@ -120,7 +145,45 @@ Partial Public Class frmMain
         FolderOpen()
     End Sub
 
-    Private Sub ListView1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragDrop
+    Private Sub mItemOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemOpenFolder.Click, mConItemFolderOpen.Click
+        FolderOpen()
+    End Sub
+
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click, mItemRefresh.Click, mConItemRefresh.Click
+        ' [F5] と同じくファイルリストを読み直す
+        GetFileList()
+    End Sub
+
+    Private Sub cmbPath_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPath.SelectedIndexChanged
+        ' 履歴の再構築や表示中のフォルダの再選択では読み直さない
+        If cmbPath.SelectedIndex < 0 OrElse CStr(cmbPath.SelectedItem) = WorkPath Then Exit Sub
+
+        If System.IO.Directory.Exists(CStr(cmbPath.SelectedItem)) Then
+            WorkPath = CStr(cmbPath.SelectedItem)
+            GetFileList()
+        End If
+    End Sub
+
+    Private Sub chkSubFolder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSubFolder.CheckedChanged
+        ' サブフォルダ列はサブフォルダ検索時のみ表示
+        If chkSubFolder.Checked Then
+            ListView1.Columns(1).Width = COLW_FOLDER
+        Else
+            ListView1.Columns(1).Width = 0
+        End If
+        If System.IO.Directory.Exists(WorkPath) Then
+            GetFileList()
+        End If
+    End Sub
+
+    Private Sub mItemDeleteHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemDeleteHistory.Click
+        ' 履歴を空にして保存する.表示中のフォルダ名は残す
+        cmbPath.Items.Clear()
+        cmbPath.Text = WorkPath
+        WriteFolderHistory()
+    End Sub
+
+    Private Sub ListView1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragDrop, cmbPath.DragDrop
         Dim DroppedData() As String
 
         ' Only the first dropped path is used.
@@ -158,7 +221,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ListView1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragEnter
+    Private Sub ListView1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragEnter, cmbPath.DragEnter
         ' Only file drops are accepted, so DragDrop always receives a FileDrop array.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
@@ -220,6 +283,42 @@ Partial Public Class frmMain
         Else
             btnRet.Enabled = True
         End If
+
+        'ファイル用のコンテキストメニューは選択中のみ有効
+        mConItemEdit.Enabled = (cCount <> 0)
+        mConItemKeyFile.Enabled = (cCount <> 0)
+        mItemCopyName.Enabled = (cCount <> 0)
+        mItemCopyPath.Enabled = (cCount <> 0)
+        mItemFileOpen.Enabled = (cCount <> 0)
+    End Sub
+
+    Private Sub mConItemEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mConItemEdit.Click
+        ItemEdit()
+    End Sub
+
+    Private Sub mConItemKeyFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mConItemKeyFile.Click
+        ' 選択ファイルの日時を同一日時の変更日時にする
+        TabControl1.SelectedTab = tabDay
+        optFromFile.Checked = True
+        SetFromFileTime()
+    End Sub
+
+    Private Sub mItemCopyName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemCopyName.Click, mItemCopyPath.Click
+        ' ファイル名またはフルパスをクリップボードへ
+        If sender Is mItemCopyName Then
+            Clipboard.SetText(ListView1.FocusedItem.Text)
+        Else
+            Clipboard.SetText(WorkPath & ListView1.FocusedItem.SubItems(1).Text & "\" & ListView1.FocusedItem.Text)
+        End If
+    End Sub
+
+    Private Sub mItemFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemFileOpen.Click
+        ' 既定のアプリケーションで開く
+        Try
+            Process.Start(WorkPath & ListView1.FocusedItem.SubItems(1).Text & "\" & ListView1.FocusedItem.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message & " (" & Err.Number & ")", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")
+        End Try
     End Sub
 
     Private Sub ItemEdit()
@@ -742,6 +841,127 @@ ErrExit:
         appSettings.OpenFolder8 = aHist(8)
         appSettings.OpenFolder9 = aHist(9)
 
+    End Sub
+
+    Private Sub WriteFolderHistory()
+        ' コンボに表示されている履歴をそのまま 0~9 に保存する
+        ' 空きは "" で保存し,次回起動時に既定のフォルダが戻らないようにする
+        Dim aHist(9) As String
+        Dim i As Integer
+
+        For i = 0 To 9
+            aHist(i) = ""
+            If i < cmbPath.Items.Count Then aHist(i) = CStr(cmbPath.Items(i))
+        Next
+        appSettings.OpenFolder0 = aHist(0)
+        appSettings.OpenFolder1 = aHist(1)
+        appSettings.OpenFolder2 = aHist(2)
+        appSettings.OpenFolder3 = aHist(3)
+        appSettings.OpenFolder4 = aHist(4)
+        appSettings.OpenFolder5 = aHist(5)
+        appSettings.OpenFolder6 = aHist(6)
+        appSettings.OpenFolder7 = aHist(7)
+        appSettings.OpenFolder8 = aHist(8)
+        appSettings.OpenFolder9 = aHist(9)
+    End Sub
+
+#End Region
+
+#Region " 設定ファイル関連 "
+
+    Private Sub MakeManifestFile()
+        ' ビジュアルスタイル(コモンコントロール Version 6)を使うためのマニフェスト
+        Dim strManifest() As String = { _
+            "<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>", _
+            "<assembly xmlns=""urn:schemas-microsoft-com:asm.v1"" manifestVersion=""1.0"">", _
+            "  <assemblyIdentity version=""1.0.0.0"" processorArchitecture=""*"" name=""" & App.AppEXEName & """ type=""win32"" />", _
+            "  <description>" & APP_TITLE & "</description>", _
+            "  <dependency>", _
+            "    <dependentAssembly>", _
+            "      <assemblyIdentity type=""win32"" name=""Microsoft.Windows.Common-Controls"" version=""6.0.0.0"" processorArchitecture=""*"" publicKeyToken=""6595b64144ccf1df"" language=""*"" />", _
+            "    </dependentAssembly>", _
+            "  </dependency>", _
+            "</assembly>"}
+
+        System.IO.File.WriteAllText(App.AppPath & "\" & App.AppEXEName & ".exe.manifest", _
+                                    Join(strManifest, vbCrLf), System.Text.Encoding.UTF8)
+    End Sub
+
+    Private Sub GetColors()
+        ' 詳細設定で RGB() 値 (R + G*256 + B*65536) として保存された色を行の色に戻す
+        cRowColor(0) = ColorTranslator.FromWin32(appSettings.SetColor0)
+        cRowColor(1) = ColorTranslator.FromWin32(appSettings.SetColor1)
+        cRowColor(2) = ColorTranslator.FromWin32(appSettings.SetColor2)
+        cRowColor(3) = ColorTranslator.FromWin32(appSettings.SetColor3)
+        cRowColor(4) = ColorTranslator.FromWin32(appSettings.SetColor4)
+        cRowColor(5) = ColorTranslator.FromWin32(appSettings.SetColor5)
+        cRowColor(6) = ColorTranslator.FromWin32(appSettings.SetColor6)
+        cRowColor(7) = ColorTranslator.FromWin32(appSettings.SetColor7)
+        cRowColor(8) = ColorTranslator.FromWin32(appSettings.SetColor8)
+        cRowColor(9) = ColorTranslator.FromWin32(appSettings.SetColor9)
+    End Sub
+
+    Private Sub GetFilterMemSet()
+        ' 時間帯の選択を先に戻す.選択で自・至が書き換わるので,記憶した時刻はその後に戻す
+        chkFilterSave.Checked = appSettings.IsFilterMemSet
+        If appSettings.IsFilterMemSet And appSettings.intFilterTimeIndex < cmbTimeSpan.Items.Count Then
+            cmbTimeSpan.SelectedIndex = appSettings.intFilterTimeIndex
+        End If
+        DateFilter_Day.Value = appSettings.FilterMemDayValue
+        DateFrom.Value = appSettings.FilterMemIntervalFromValue
+        DateTo.Value = appSettings.FilterMemIntervalToValue
+        TimeFrom.Value = appSettings.FilterMemTimeFromValue0
+        TimeTo.Value = appSettings.FilterMemTimeToValue0
+        ' 設定を保存しない場合はフィルタなしで起動する
+        ' 自以前・自以降は期間の後に戻す (期間の記憶フラグを期間のチェックから書き直すため)
+        If appSettings.IsFilterMemSet Then
+            chkDay.Checked = appSettings.IsFilterMemDay
+            chkKikan.Checked = appSettings.IsFilterMemInterval
+            chkTimeSpan.Checked = appSettings.IsFilterMemTime
+            chkBefore.Checked = appSettings.IsFilterIntervalA
+            chkAfter.Checked = appSettings.IsFilterIntervalB
+        End If
+    End Sub
+
+    Private Sub WriteFilterMemSet()
+        ' 各フィルタの記憶フラグはチェック時に更新済み.保存しない場合はすべて解除する
+        appSettings.IsFilterMemSet = chkFilterSave.Checked
+        If chkFilterSave.Checked = False Then
+            appSettings.IsFilterMemDay = False
+            appSettings.IsFilterMemInterval = False
+            appSettings.IsFilterMemTime = False
+        End If
+        appSettings.IsFilterIntervalA = chkBefore.Checked
+        appSettings.IsFilterIntervalB = chkAfter.Checked
+        appSettings.intFilterTimeIndex = cmbTimeSpan.SelectedIndex
+    End Sub
+
+    Private Sub GetEscapeExt()
+        ' 保存された除外拡張子と同じ名前のチェックボックスをチェックする
+        ' ステータスバーはチェックボックスの CheckedChanged で更新される
+        Dim strEscapeExt() As String
+        Dim i As Integer
+
+        If appSettings.IsEscapeExtensionSet And appSettings.EscapeExtensionSet <> "" Then
+            strEscapeExt = Split(appSettings.EscapeExtensionSet, DMT)
+            For i = 0 To 11
+                chkEscapeExt(i).Checked = (Array.IndexOf(strEscapeExt, chkEscapeExt(i).Text) >= 0)
+            Next
+        End If
+    End Sub
+
+    Private Sub WriteEscapeExt()
+        ' チェックされている除外拡張子を区切文字でつないで保存する
+        Dim strEscapeExt As New List(Of String)
+        Dim i As Integer
+
+        appSettings.IsEscapeExtensionSet = chkExtSave.Checked
+        If chkExtSave.Checked Then
+            For i = 0 To 11
+                If chkEscapeExt(i).Checked Then strEscapeExt.Add(chkEscapeExt(i).Text)
+            Next
+        End If
+        appSettings.EscapeExtensionSet = Join(strEscapeExt.ToArray, DMT)
     End Sub
 
 #End Region

@@ -90,4 +90,129 @@ Partial Public Class frmMain
         SetAdjustTime()
         Me.IsClear = False
     End Sub
+
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        ' 同一日時・シフトのタブだけがモードを切り替える
+        If Not (TabControl1.SelectedTab Is tabDay Or TabControl1.SelectedTab Is tabShift) Then Exit Sub
+        UpdateMode = CStr(TabControl1.SelectedTab.Tag)
+        SetModeText()
+        ' 変更後の列をモードに合わせて計算し直す
+        If UpdateMode = "シフト" Then
+            SetAdjustTime()
+        ElseIf optFromFile.Checked Then
+            SetFromFileTime()
+        Else
+            SetTday()
+        End If
+    End Sub
+
+    Private Sub SetModeText()
+        Dim bChecked As Boolean
+        If UpdateMode = "同一日時" Then
+            bChecked = chkIdt_0.Checked Or chkIdt_1.Checked Or chkIdt_2.Checked
+        Else
+            bChecked = chkUpdate_0.Checked Or chkUpdate_1.Checked Or chkUpdate_2.Checked
+        End If
+        If bChecked Then
+            Me.sbMode.Text = UpdateMode & "/変更あり"
+        Else
+            Me.sbMode.Text = UpdateMode & "/変更なし"
+        End If
+    End Sub
+
+    Private Sub chkIdt_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        chkIdt_0.CheckedChanged, chkIdt_1.CheckedChanged, chkIdt_2.CheckedChanged, _
+        chkUpdate_0.CheckedChanged, chkUpdate_1.CheckedChanged, chkUpdate_2.CheckedChanged
+        ' 更新日時に合わせる場合は作成日時とアクセス日時の日時は使わない
+        Me.dateNewTime_0.Enabled = Me.chkIdt_0.Checked And Not Me.optAwase_1.Checked
+        Me.dateNewTime_1.Enabled = Me.chkIdt_1.Checked
+        Me.dateNewTime_2.Enabled = Me.chkIdt_2.Checked And Not Me.optAwase_1.Checked
+        SetModeText()
+    End Sub
+
+    Private Sub optAwase_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optAwase_1.CheckedChanged
+        ' 更新日時に合わせる場合は 3 つとも変更し,更新日時の日時だけを入力する
+        Me.chkIdt_0.Checked = Me.optAwase_1.Checked : Me.chkIdt_1.Checked = Me.optAwase_1.Checked : Me.chkIdt_2.Checked = Me.optAwase_1.Checked
+        Me.chkIdt_0.Enabled = Not Me.optAwase_1.Checked : Me.chkIdt_1.Enabled = Not Me.optAwase_1.Checked : Me.chkIdt_2.Enabled = Not Me.optAwase_1.Checked
+    End Sub
+
+    Private Sub optThisTime_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optThisTime.CheckedChanged
+        If Me.optThisTime.Checked Then SetTday()
+    End Sub
+
+    Private Sub optFromFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optFromFile.Click
+        ' チェック済みでもクリックのたびに選択ファイルから取り直す
+        SetFromFileTime()
+    End Sub
+
+    Private Sub SetFilterText()
+        If Me.chkDay.Checked Or Me.chkKikan.Checked Or Me.chkTimeSpan.Checked Then
+            Me.tabFilter.Text = "フィルタ <ON>"
+            Me.sbFilter1.Text = "フィルタあり"
+        Else
+            Me.tabFilter.Text = "フィルタ <OFF>"
+            Me.sbFilter1.Text = "フィルタなし"
+        End If
+    End Sub
+
+    Private Sub chkDay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDay.CheckedChanged
+        ' 日付フィルタは即時に読み直す
+        Me.DateFilter_Day.Enabled = Me.chkDay.Checked
+        appSettings.IsFilterMemDay = Me.chkDay.Checked
+        SetFilterText()
+        If IsLoaded Then GetFileList()
+    End Sub
+
+    Private Sub DateFilter_Day_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateFilter_Day.ValueChanged
+        If IsLoaded And Me.chkDay.Checked Then GetFileList()
+    End Sub
+
+    Private Sub chkKikan_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        chkKikan.CheckedChanged, chkBefore.CheckedChanged, chkAfter.CheckedChanged
+        ' 自以前と自以降は排他.どちらかの場合は至を使わない.変更後に [F5]
+        If sender Is Me.chkBefore And Me.chkBefore.Checked Then Me.chkAfter.Checked = False
+        If sender Is Me.chkAfter And Me.chkAfter.Checked Then Me.chkBefore.Checked = False
+        Me.DateFrom.Enabled = Me.chkKikan.Checked
+        Me.chkBefore.Enabled = Me.chkKikan.Checked : Me.chkAfter.Enabled = Me.chkKikan.Checked
+        Me.DateTo.Enabled = Me.chkKikan.Checked And Not (Me.chkBefore.Checked Or Me.chkAfter.Checked)
+        appSettings.IsFilterMemInterval = Me.chkKikan.Checked
+        SetFilterText()
+    End Sub
+
+    Private Sub chkTimeSpan_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTimeSpan.CheckedChanged
+        ' 変更後に [F5]
+        Me.cmbTimeSpan.Enabled = Me.chkTimeSpan.Checked
+        Me.TimeFrom.Enabled = Me.chkTimeSpan.Checked : Me.TimeTo.Enabled = Me.chkTimeSpan.Checked
+        appSettings.IsFilterMemTime = Me.chkTimeSpan.Checked
+        SetFilterText()
+    End Sub
+
+    Private Sub cmbTimeSpan_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTimeSpan.SelectedIndexChanged
+        ' AM, PM と詳細設定の時間帯 1~3 (設定1 は FilterMemTimeFromValue1 と組)
+        Select Case Me.cmbTimeSpan.SelectedIndex
+            Case 0
+                Me.TimeFrom.Value = Today : Me.TimeTo.Value = Today.Add(New TimeSpan(11, 59, 59))
+            Case 1
+                Me.TimeFrom.Value = Today.AddHours(12) : Me.TimeTo.Value = Today.Add(New TimeSpan(23, 59, 59))
+            Case 2
+                Me.TimeFrom.Value = appSettings.FilterMemTimeFromValue1 : Me.TimeTo.Value = appSettings.FilterMemTimeToValue1
+            Case 3
+                Me.TimeFrom.Value = appSettings.FilterMemTimeFromValue2 : Me.TimeTo.Value = appSettings.FilterMemTimeToValue2
+            Case 4
+                Me.TimeFrom.Value = appSettings.FilterMemTimeFromValue3 : Me.TimeTo.Value = appSettings.FilterMemTimeToValue3
+        End Select
+    End Sub
+
+    Private Sub chkExt_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        chkExt_0.CheckedChanged, chkExt_1.CheckedChanged, chkExt_2.CheckedChanged, chkExt_3.CheckedChanged, _
+        chkExt_4.CheckedChanged, chkExt_5.CheckedChanged, chkExt_6.CheckedChanged, chkExt_7.CheckedChanged, _
+        chkExt_8.CheckedChanged, chkExt_9.CheckedChanged, chkExt_10.CheckedChanged, chkExt_11.CheckedChanged
+        ' チェックされた除外拡張子をステータスバーに表示.チェック後にファイルリストを更新する
+        Dim strEscapeExt As String = ""
+        For Each chk As CheckBox In chkEscapeExt
+            If chk.Checked Then strEscapeExt = strEscapeExt & chk.Text & " "
+        Next
+        If strEscapeExt = "" Then strEscapeExt = "なし"
+        Me.sbEscapeExt1.Text = Trim(strEscapeExt)
+    End Sub
 End Class

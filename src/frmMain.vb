@@ -51,6 +51,10 @@ Partial Public Class frmMain
     Friend WithEvents chkProp_3 As System.Windows.Forms.CheckBox
     Friend WithEvents chkExt_4 As System.Windows.Forms.CheckBox
     Friend WithEvents mnuHelp As System.Windows.Forms.MenuItem
+    ''' <summary>
+    ''' Each attribute has a pair of these RadioButtons, one to set the flag and an _off one to
+    ''' clear it.
+    ''' </summary>
     Friend WithEvents chkHidden_off As System.Windows.Forms.RadioButton
     Friend WithEvents mItemTopic As System.Windows.Forms.MenuItem
     Friend WithEvents chkExt_5 As System.Windows.Forms.CheckBox
@@ -67,6 +71,10 @@ Partial Public Class frmMain
     Friend WithEvents optAwase_0 As System.Windows.Forms.RadioButton
     Friend WithEvents optAwase_1 As System.Windows.Forms.RadioButton
     Friend WithEvents chkProperty As System.Windows.Forms.CheckBox
+    ''' <summary>
+    ''' Despite the chk prefix these are RadioButtons, so only one per container can be checked at a
+    ''' time.
+    ''' </summary>
     Friend WithEvents chkArchive As System.Windows.Forms.RadioButton
     Friend WithEvents chkSystem As System.Windows.Forms.RadioButton
     Friend WithEvents chkHidden As System.Windows.Forms.RadioButton
