@@ -904,7 +904,7 @@ ErrExit:
     Private Sub GetFilterMemSet()
         ' 時間帯の選択を先に戻す.選択で自・至が書き換わるので,記憶した時刻はその後に戻す
         chkFilterSave.Checked = appSettings.IsFilterMemSet
-        If appSettings.IsFilterMemSet And appSettings.intFilterTimeIndex < cmbTimeSpan.Items.Count Then
+        If appSettings.IsFilterMemSet Then
             cmbTimeSpan.SelectedIndex = appSettings.intFilterTimeIndex
         End If
         DateFilter_Day.Value = appSettings.FilterMemDayValue

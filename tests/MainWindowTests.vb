@@ -61,6 +61,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub OpenFolderMenuListsTheChosenFolder()
+        Dim dir As String = NewFolder("a.txt", Now)
+        Dim f As frmMain = Start(dir)
+        IO.File.WriteAllText(Path.Combine(dir, "new.txt"), "")
+        ' フォルダの選択画面は表示中のフォルダを選んで開く
+        Assert.Equal(1, Answering(Sub() f.mItemOpenFolder.PerformClick(), Ok))
+        Assert.Equal({"a.txt", "new.txt"}, Names(f))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub HistoryPickListsThatFolder()
         Dim dirA As String = NewFolder("a.txt", Now)
         Dim dirB As String = NewFolder("b.txt", Now)

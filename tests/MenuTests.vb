@@ -28,6 +28,16 @@ Public Class MenuTests
         Assert.True(f.chkExt_0.Enabled)
         Assert.Equal({".e11", ".e12"}, {appSettings.EscapeExtension10, appSettings.EscapeExtension11})
         Assert.Equal({".e11", ".e12"}, {f.chkExt_10.Text, f.chkExt_11.Text})
+        ' 12 番目だけを変えても保存できる
+        Dim canSave As Boolean
+        Options(f, Sub(d)
+                       d.txtEscapeExt_11.Text = "e13"
+                       canSave = d.btnRet.Enabled
+                       d.btnRet.PerformClick()
+                       d.Close()
+                   End Sub)
+        Assert.True(canSave)
+        Assert.Equal(".e13", f.chkExt_11.Text)
         f.Close()
     End Sub
 
