@@ -474,6 +474,8 @@ Partial Public Class frmMain
       ' Selecting item 0 on an empty list would throw.
       If iCount <> 0 Then
         ListView1.Items(0).Selected = True
+        ' ファイルのメニューは FocusedItem を使うので,選択した行にフォーカスも置く
+        ListView1.Items(0).Focused = True
       End If
 
       ' フォルダヒストリー

@@ -229,8 +229,8 @@ Partial Public Class frmMain
 										ReDim strAssyVerSp(1)
 										strAssyVerSp(0) = vi.FileMajorPart.ToString
 										strAssyVerSp(1) = vi.FileMinorPart.ToString
-										If IsDate(CStr(dtmCreationTime) & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
-											dtmAssyVer = CDate(CStr(dtmCreationTime) & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
+										If IsDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
+											dtmAssyVer = CDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
 											dtmNewTime = dtmAssyVer
 										End If
 									End If
@@ -445,8 +445,8 @@ Partial Public Class frmMain
                                 ReDim strAssyVerSp(1)
                                 strAssyVerSp(0) = vi.FileMajorPart.ToString
                                 strAssyVerSp(1) = vi.FileMinorPart.ToString
-                                If IsDate(CStr(dtmCreationTime) & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
-                                    dtmAssyVer = CDate(CStr(dtmCreationTime) & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
+                                If IsDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
+                                    dtmAssyVer = CDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
                                     'バージョンに時刻を設定する場合は内部を退避
                                     For cnt As Integer = 0 To 2
                                         strWorkDate(cnt) = dtmAssyVer

@@ -298,9 +298,10 @@ Partial Public Class frmMain
 
     Private Sub mConItemKeyFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mConItemKeyFile.Click
         ' 選択ファイルの日時を同一日時の変更日時にする
+        ' タブの切り替えか optFromFile のチェックで読まれないときだけここで読む
+        If TabControl1.SelectedTab Is tabDay AndAlso optFromFile.Checked Then SetFromFileTime()
         TabControl1.SelectedTab = tabDay
         optFromFile.Checked = True
-        SetFromFileTime()
     End Sub
 
     Private Sub mItemCopyName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemCopyName.Click, mItemCopyPath.Click
@@ -511,9 +512,13 @@ Partial Public Class frmMain
 
                                 ' The text is the source date followed by major:minor:0. Version
                                 ' 2.15 appends 2:15:0. IsDate rejects values such as minor 75,
-                                ' which cannot be a minute, so the row is not converted.
-                                If IsDate((SourceDate & " " & ver(0) & ":" & ver(1)) & ":0") Then
-                                    NewTime = CDate((SourceDate & " " & ver(0) & ":" & ver(1)) & ":0")
+                                ' which cannot be a minute, so the row keeps its fixed or shifted
+                                ' time below.
+                                If IsDate((Format(SourceDate, "yyyy/MM/dd") & " " & ver(0) & ":" & ver(1)) & ":0") Then
+                                    NewTime = CDate((Format(SourceDate, "yyyy/MM/dd") & " " & ver(0) & ":" & ver(1)) & ":0")
+                                    ' This jumps past the fixed-date and shift branches, so the
+                                    ' version result is written unchanged.
+                                    GoTo 継続
                                 End If
 
                             Catch ex As Exception
@@ -521,11 +526,8 @@ Partial Public Class frmMain
                                 ' If the version cannot be read, the row falls back to the
                                 ' picker's update time.
                                 NewTime = dateNewTime_1.Value
+                                GoTo 継続
                             End Try
-
-                            ' This jumps past the fixed-date and shift branches, so the version
-                            ' result is written unchanged.
-                            GoTo 継続
                         End If
 
                         If UpdateMode = "同一日時" Then

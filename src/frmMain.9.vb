@@ -140,9 +140,9 @@ Partial Public Class frmMain
         If Me.optThisTime.Checked Then SetTday()
     End Sub
 
-    Private Sub optFromFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optFromFile.Click
-        ' チェック済みでもクリックのたびに選択ファイルから取り直す
-        SetFromFileTime()
+    Private Sub optFromFile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optFromFile.CheckedChanged, optFromFile.Click
+        ' チェックされたとき,またチェック済みでもクリックのたびに選択ファイルから取り直す
+        If Me.optFromFile.Checked Then SetFromFileTime()
     End Sub
 
     Private Sub SetFilterText()

@@ -101,6 +101,10 @@ Public Class MenuTests
     <Fact>
     Public Sub CopyNameAndPath()
         Dim f As frmMain = Start(dir)
+        ' 読み直した一覧では本体が選んだ最初の行が対象になる
+        f.mItemRefresh.PerformClick()
+        f.mItemCopyName.PerformClick()
+        Assert.Equal("a.txt", Clipboard.GetText())
         SelectOnly(f, "b.log")
         f.mItemCopyName.PerformClick()
         Assert.Equal("b.log", Clipboard.GetText())

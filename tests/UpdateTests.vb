@@ -78,6 +78,40 @@ Public Class UpdateTests
         Assert.Equal(#3/5/2024 10:20:30 AM#, f.dateNewTime_1.Value)
         f.optThisTime.Checked = True
         Assert.InRange(f.dateNewTime_1.Value, Now.AddMinutes(-1), Now)
+        ' クリック以外でチェックされても選択ファイルから取る
+        SelectOnly(f, "u2.txt")
+        f.optFromFile.Checked = True
+        Assert.Equal(#7/8/2022 9:10:11 AM#, f.dateNewTime_1.Value)
+        ' 選択がなければメッセージは 1 回だけ出て,現在時刻に戻る
+        f.mItemReset.PerformClick()
+        f.optThisTime.Checked = True
+        Assert.Equal(1, Answering(Sub() f.optFromFile.PerformClick(), Ok, Ok))
+        Assert.True(f.optThisTime.Checked)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub VersionBecomesTheTimeOnTheFilesOwnDate()
+        ' 4.6 は 04:06:00 になり,17.1300 は時刻にならないので同一日時の日時のまま
+        Dim vdir As String = NewFolder()
+        Dim v As String = Path.Combine(vdir, "v.dll")
+        Dim w As String = Path.Combine(vdir, "w.dll")
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "System.Buffers.dll"), v)
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Microsoft.TestPlatform.CoreUtilities.dll"), w)
+        IO.File.SetLastWriteTime(v, #3/5/2024 10:20:30 AM#)
+        Dim f As frmMain = Start(vdir, Sub(c) c.IsVersionToTime = True)
+        f.chkIdt_1.Checked = True
+        f.dateNewTime_1.Value = #1/2/2020 3:04:05 AM#
+        f.chkUseVersion.Checked = True
+        Assert.Equal("2024/03/05(火) 04:06:00", SelectOnly(f, "v.dll").SubItems(4).Text)
+        Assert.Equal("2020/01/02(木) 03:04:05", SelectOnly(f, "w.dll").SubItems(4).Text)
+        ' 一覧の読み直しでも同じ
+        f.mItemRefresh.PerformClick()
+        Assert.Equal("2024/03/05(火) 04:06:00", SelectOnly(f, "v.dll").SubItems(4).Text)
+        f.btnAll.PerformClick()
+        Assert.Equal(1, Run(f, Yes))
+        Assert.Equal(#3/5/2024 4:06:00 AM#, IO.File.GetLastWriteTime(v))
+        Assert.Equal(#1/2/2020 3:04:05 AM#, IO.File.GetLastWriteTime(w))
         f.Close()
     End Sub
 
