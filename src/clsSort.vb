@@ -95,8 +95,8 @@ Public Class clsSort
             Try
                 Select Case _mode
                     Case ComparerMode.Integer
-                        result = Integer.Parse(itemx.SubItems(_column).Text) - _
-                            Integer.Parse(itemy.SubItems(_column).Text)
+                        result = Integer.Parse(itemx.SubItems(_column).Text).CompareTo( _
+                            Integer.Parse(itemy.SubItems(_column).Text))
                     Case ComparerMode.DateTime
                         result = DateTime.Compare( _
                             DateTime.Parse(itemx.SubItems(_column).Text), _

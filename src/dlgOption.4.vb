@@ -46,10 +46,9 @@ Partial Public Class dlgOption
 			.cmbTimeSpan.Items.Add(appSettings.FilterMemTimeText1)
 			.cmbTimeSpan.Items.Add(appSettings.FilterMemTimeText2)
 			.cmbTimeSpan.SelectedIndex = nIndex
-			' Only indices 3 and 4, the second and third captions, reload TimeFrom and TimeTo
-			' here. The range is chosen by matching text, so if two captions are equal, the first
-			' matching Case wins.
-			If .cmbTimeSpan.SelectedIndex > 2 Then
+			' Indices 2 to 4, the three captions, reload TimeFrom and TimeTo here. The range is
+			' chosen by matching text, so if two captions are equal, the first matching Case wins.
+			If .cmbTimeSpan.SelectedIndex > 1 Then
 				Dim strSelectText As String = .cmbTimeSpan.Text
 				Dim dtms(1) As Date
 				Select Case strSelectText

@@ -111,7 +111,11 @@ Public Class dlgSub
         EditTime = DateTimePicker3.Value
         ' This is the hour offset from the main window. With EditTime at 10:00 and a value of 9,
         ' column 4 shows 19:00.
-        lngFactor = CInt(CType(Owner, frmMain).UpDownH.Text)
+        ' A box that holds no number gives no offset.
+        Try
+            lngFactor = CInt(CType(Owner, frmMain).UpDownH.Text)
+        Catch ex As Exception
+        End Try
 
         '以降ファイルが存在する場合のみ
         '属性がREADの場合CloseするまでREADだから
@@ -189,11 +193,13 @@ Public Class dlgSub
                 End If
 
                 ' Columns 2, 3 and 4 of the owner's row hold the attributes, modification time and
-                ' offset time.
+                ' offset time. The times change only when the modification time was written.
                 ListV = CType(Owner, frmMain).ListView1
                 ListV.Items(ListIndex).Text = strFileName
-                ListV.Items(ListIndex).SubItems(3).Text = Format(EditTime, "yyyy/MM/dd(ddd) HH:mm:ss")
-                ListV.Items(ListIndex).SubItems(4).Text = Format(DateAdd(DateInterval.Hour, lngFactor, EditTime), "yyyy/MM/dd(ddd) HH:mm:ss")
+                If optAwase_1.Checked Or chkUpdate_1.Checked Then
+                    ListV.Items(ListIndex).SubItems(3).Text = Format(EditTime, "yyyy/MM/dd(ddd) HH:mm:ss")
+                    ListV.Items(ListIndex).SubItems(4).Text = Format(DateAdd(DateInterval.Hour, lngFactor, EditTime), "yyyy/MM/dd(ddd) HH:mm:ss")
+                End If
                 If chkProperty.Checked Then
                     If chkReadOnly.Checked Then
                         ' This builds four letters in the order R, A, S, H, with "-" for each one

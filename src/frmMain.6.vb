@@ -370,16 +370,18 @@ Partial Public Class frmMain
   Private Shared Sub GetSubfolders(ByVal folderName As String, ByRef subFolders As ArrayList)
     ' サブフォルダのリストを取得する。
     Dim sub_folder_name As String
-    ' Depth first: each folder is added before its own subfolders. An exception from
-    ' GetDirectories ends the walk and reaches the caller. In GetFileList that call sits outside
-    ' the Try.
-    For Each sub_folder_name In Directory.GetDirectories(folderName)
-      ' サブフォルダを追加する。
-      subFolders.Add(sub_folder_name)
+    ' Depth first: each folder is added before its own subfolders. A folder that cannot be read
+    ' adds no subfolders, and the walk goes on with the others.
+    Try
+      For Each sub_folder_name In Directory.GetDirectories(folderName)
+        ' サブフォルダを追加する。
+        subFolders.Add(sub_folder_name)
 
-      ' サブフォルダのサブフォルダを再帰的に取得する。
-      GetSubfolders(sub_folder_name, subFolders)
-    Next sub_folder_name
+        ' サブフォルダのサブフォルダを再帰的に取得する。
+        GetSubfolders(sub_folder_name, subFolders)
+      Next sub_folder_name
+    Catch ex As Exception
+    End Try
   End Sub
 
   ''' <summary>

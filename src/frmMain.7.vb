@@ -145,9 +145,10 @@ Partial Public Class frmMain
 									liCreationTime = CInt(Format(dtmCreationTime, "HHmmss"))
 									liTimeFrom = CInt(Format(TimeFrom.Value, "HHmmss"))
 									liTimeTo = CInt(Format(TimeTo.Value, "HHmmss"))
-									' When From is below To, this is an ordinary range and both
-									' ends are kept.
-									If liTimeFrom < liTimeTo Then
+									' When From is not above To, this is an ordinary range and
+									' both ends are kept. Equal From and To keep only that exact
+									' second.
+									If liTimeFrom <= liTimeTo Then
 										'通常の条件式
 										If liCreationTime < liTimeFrom Or liCreationTime > liTimeTo Then
 											''時間範囲外の場合
@@ -156,8 +157,7 @@ Partial Public Class frmMain
 									Else
 										' Otherwise the range wraps past midnight. From 220000 and
 										' To 30000 keep 22:00:00–23:59:59 and 00:00:00–03:00:00
-										' and drop 12:00:00. Equal From and To keep only that
-										' exact second.
+										' and drop 12:00:00.
 										If liCreationTime < liTimeFrom And liCreationTime > liTimeTo Then
 											''時間範囲外の場合
 											bFileMatch = True
@@ -370,15 +370,19 @@ Partial Public Class frmMain
 
         'フィルタ
         ReDim intFilter(5)
-        intFilter(0) = CInt(Me.UpDownY.Text)
-        intFilter(1) = CInt(Me.UpDownM.Text)
-        intFilter(2) = CInt(Me.UpDownD.Text)
-        intFilter(3) = CInt(Me.UpDownH.Text)
-        ' Minute and second offsets stay 0 unless IsUseMinute is on.
-        If appSettings.IsUseMinute = True Then
-            intFilter(4) = CInt(Me.UpDownMn.Text)
-            intFilter(5) = CInt(Me.UpDownS.Text)
-        End If
+        ' Minute and second offsets stay 0 unless IsUseMinute is on. As in GetFileNames, a
+        ' non-numeric field ends parsing, so it and the fields after it stay 0.
+        Try
+            intFilter(0) = CInt(Me.UpDownY.Text)
+            intFilter(1) = CInt(Me.UpDownM.Text)
+            intFilter(2) = CInt(Me.UpDownD.Text)
+            intFilter(3) = CInt(Me.UpDownH.Text)
+            If appSettings.IsUseMinute = True Then
+                intFilter(4) = CInt(Me.UpDownMn.Text)
+                intFilter(5) = CInt(Me.UpDownS.Text)
+            End If
+        Catch oExcept As Exception
+        End Try
 
         lngCount = 0
         '読み取り専用を無視する

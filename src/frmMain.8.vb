@@ -405,7 +405,8 @@ Partial Public Class frmMain
             End If
         End If
 
-        ListView1.Select() 'フォーカス移動
+        ' While the user types in the box, it keeps the focus for the next digit.
+        If Not CType(sender, DomainUpDown).ContainsFocus Then ListView1.Select() 'フォーカス移動
     End Sub
 
 #End Region
@@ -415,15 +416,18 @@ Partial Public Class frmMain
     Public Sub SetAdjustTime()
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor ' マウスカーソルを砂時計にする
 
-        ' CInt raises an error unless all six boxes hold numbers. The calling handlers only check
-        ' the box that changed.
+        ' The calling handlers only check the box that changed. If parsing stops at a box that
+        ' holds no number, that box and every later field stay 0, as in SetVersionTime.
         Dim BaseYear(5) As Integer
-        BaseYear(0) = CInt(UpDownY.Text)
-        BaseYear(1) = CInt(UpDownM.Text)
-        BaseYear(2) = CInt(UpDownD.Text)
-        BaseYear(3) = CInt(UpDownH.Text)
-        BaseYear(4) = CInt(UpDownMn.Text)
-        BaseYear(5) = CInt(UpDownS.Text)
+        Try
+            BaseYear(0) = CInt(UpDownY.Text)
+            BaseYear(1) = CInt(UpDownM.Text)
+            BaseYear(2) = CInt(UpDownD.Text)
+            BaseYear(3) = CInt(UpDownH.Text)
+            BaseYear(4) = CInt(UpDownMn.Text)
+            BaseYear(5) = CInt(UpDownS.Text)
+        Catch ex As Exception
+        End Try
 
         Dim NewTime As DateTime
         Dim SourceDate As DateTime
@@ -785,7 +789,7 @@ ErrExit:
         Dim cItem As Integer
 
         Dim aHist() As String
-        Dim fFolder(9) As String
+        Dim fFolder(10) As String
 
         ReDim aHist(9)
 
@@ -806,10 +810,11 @@ ErrExit:
             If aHist(0) <> sSelected And sSelected <> "" Then
 
                 cItem = 1
-                ' Only slots 0 to 7 are scanned, so the oldest slot drops out. Any entry equal to
-                ' the selection is skipped, so it is not duplicated. For example, with A,B,C,
-                ' choosing B gives B,A,C, and choosing D gives D,A,B,C.
-                For i = 0 To 7
+                ' All ten slots are scanned and the first nine kept behind the selection, so with
+                ' a full history the oldest slot drops out. Any entry equal to the selection is
+                ' skipped, so it is not duplicated. For example, with A,B,C, choosing B gives
+                ' B,A,C, and choosing D gives D,A,B,C.
+                For i = 0 To 9
                     If sSelected <> aHist(i) Then
                         fFolder(cItem) = aHist(i)
                         cItem = cItem + 1
@@ -819,7 +824,7 @@ ErrExit:
                 aHist(0) = sSelected '選択されたものを先頭へ
                 cmbPath.Items.Clear()
                 cmbPath.Items.Add(aHist(0))
-                For i = 1 To 8 '要素2から9へ配置
+                For i = 1 To 9 '要素2から10へ配置
                     ' Copying stops at the first empty slot.
                     If fFolder(i) = "" Then Exit For
                     aHist(i) = fFolder(i)

@@ -117,6 +117,11 @@ Public Class MainWindowTests
         f.chkSubFolder.Checked = False
         Assert.Equal({"a.txt"}, Names(f))
         Assert.Equal(0, f.ListView1.Columns(1).Width)
+        ' 読めなくなったフォルダでも一覧は終わる
+        f.chkSubFolder.Checked = True
+        Directory.Delete(dir, True)
+        f.mItemRefresh.PerformClick()
+        Assert.Empty(Names(f))
         f.Close()
     End Sub
 

@@ -42,6 +42,12 @@ Public Class UpdateTests
         Assert.Equal(1, Run(f, Yes))
         Assert.Equal(#3/6/2024 8:20:30 AM#, IO.File.GetLastWriteTime(u1))
         Assert.Equal(#7/8/2022 9:10:11 AM#, IO.File.GetLastWriteTime(u2))
+        ' 数字のないボックスから後はずらさない
+        f.UpDownY.Text = ""
+        f.UpDownD.SelectedIndex = f.UpDownD.Items.IndexOf(2)
+        Assert.Equal("2024/03/06(水) 08:20:30", row.SubItems(4).Text)
+        Assert.Equal(1, Run(f, Yes))
+        Assert.Equal(#3/6/2024 8:20:30 AM#, IO.File.GetLastWriteTime(u1))
         ' 同一日時に戻すと変更後の列は同一日時の値になる
         f.TabControl1.SelectedTab = f.tabDay
         Assert.Equal("同一日時/変更なし", f.sbMode.Text)
