@@ -160,11 +160,13 @@ Partial Public Class frmMain
     Friend WithEvents chkKikan As System.Windows.Forms.CheckBox
     Friend WithEvents chkTimeSpan As System.Windows.Forms.CheckBox
 
+#Region "Windows 用 Form デザイナで必要です。"
     ''' <summary>
     ''' Container for designer-created components that are not controls, so they are released
     ''' together in Dispose.
     ''' </summary>
     Private components As System.ComponentModel.IContainer
+#End Region
 
     ''' <summary>
     ''' Windows Forms needs a single-threaded apartment for the clipboard, common dialogs and drag
