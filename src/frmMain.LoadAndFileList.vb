@@ -11,22 +11,6 @@ Imports System.ComponentModel
 Partial Public Class frmMain
   Inherits System.Windows.Forms.Form
 
-  ' ファイル総数
-  'ロード済フラグ
-
-  'キャンセルボタン
-
-  'リスト幅
-
-  '
-  ' パスマスク
-  '
-
-  ' サブフォルダ
-
-  ' 置換除外拡張子チェック配列
-
-
   ''' <summary>
   ''' ロード
   ''' </summary>

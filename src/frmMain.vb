@@ -202,9 +202,12 @@ Partial Public Class frmMain
 #End Region
     Private strTargetFiles() As String
     ' ★表示カウント
+    ' ファイル総数
     Private iCount As Integer = 0
     Private cCount As Integer = 0
+    'ロード済フラグ
     Private IsLoaded As Boolean = False
+    'キャンセルボタン
     Private IsCancel As Boolean = False
     Private IsCancelTrue As Boolean = False
     ''' <summary>
@@ -213,6 +216,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private UpdateMode As String = "同一日時"
     Private IsClear As Boolean = False
+    'リスト幅
     Private Const COLW_FILE As Integer = 156
     Private Const COLW_FOLDER As Integer = 175
     ''' <summary>属性列幅</summary>
@@ -224,6 +228,9 @@ Partial Public Class frmMain
     ''' カラムソート機能を実装する為の ListViewItemComparer の作成
     ''' </summary>
     Private listViewItemSorter As clsSort.ListViewItemComparer
+    '
+    ' パスマスク
+    '
     ''' <summary>
     ''' A wildcard mask that matches every file name.
     ''' </summary>
@@ -232,12 +239,14 @@ Partial Public Class frmMain
     ''' Single-character separator; any text joined with it must not itself contain a vertical bar.
     ''' </summary>
     Private Const DMT As String = "|"
+    ' サブフォルダ
     ''' <summary>
     ''' ArrayList holds Object, so under Option Strict On each item must be cast explicitly when
     ''' read.
     ''' </summary>
     Private subFolders As New ArrayList
     Private WorkSubPath As String
+    ' 置換除外拡張子チェック配列
     ''' <summary>
     ''' An upper bound of 11 gives twelve elements, indices 0 to 11, the same count as chkExt_0
     ''' through chkExt_11.
