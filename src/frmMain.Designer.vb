@@ -559,7 +559,7 @@ Partial Public Class frmMain
         'optFromFile
         '
         Me.optFromFile.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.optFromFile.Location = New System.Drawing.Point(8, COLW_ATTR)
+        Me.optFromFile.Location = New System.Drawing.Point(8, 40)
         Me.optFromFile.Name = "optFromFile"
         Me.optFromFile.Size = New System.Drawing.Size(116, 19)
         Me.optFromFile.TabIndex = 1
@@ -581,7 +581,7 @@ Partial Public Class frmMain
         'optAwase_1
         '
         Me.optAwase_1.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.optAwase_1.Location = New System.Drawing.Point(8, COLW_ATTR)
+        Me.optAwase_1.Location = New System.Drawing.Point(8, 40)
         Me.optAwase_1.Name = "optAwase_1"
         Me.optAwase_1.Size = New System.Drawing.Size(116, 19)
         Me.optAwase_1.TabIndex = 1
@@ -627,7 +627,7 @@ Partial Public Class frmMain
         '
         Me.TimeTo.Enabled = False
         Me.TimeTo.Format = System.Windows.Forms.DateTimePickerFormat.Time
-        Me.TimeTo.Location = New System.Drawing.Point(COLW_ATTR, 72)
+        Me.TimeTo.Location = New System.Drawing.Point(40, 72)
         Me.TimeTo.Name = "TimeTo"
         Me.TimeTo.ShowUpDown = True
         Me.TimeTo.Size = New System.Drawing.Size(104, 19)
@@ -638,7 +638,7 @@ Partial Public Class frmMain
         '
         Me.TimeFrom.Enabled = False
         Me.TimeFrom.Format = System.Windows.Forms.DateTimePickerFormat.Time
-        Me.TimeFrom.Location = New System.Drawing.Point(COLW_ATTR, 48)
+        Me.TimeFrom.Location = New System.Drawing.Point(40, 48)
         Me.TimeFrom.Name = "TimeFrom"
         Me.TimeFrom.ShowUpDown = True
         Me.TimeFrom.Size = New System.Drawing.Size(104, 19)
@@ -714,7 +714,7 @@ Partial Public Class frmMain
         Me.DateTo.CustomFormat = "yyyy/MM/dd(ddd) HH:mm:ss"
         Me.DateTo.Enabled = False
         Me.DateTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTo.Location = New System.Drawing.Point(COLW_ATTR, 72)
+        Me.DateTo.Location = New System.Drawing.Point(40, 72)
         Me.DateTo.Name = "DateTo"
         Me.DateTo.Size = New System.Drawing.Size(184, 19)
         Me.DateTo.TabIndex = 4
@@ -725,7 +725,7 @@ Partial Public Class frmMain
         Me.DateFrom.CustomFormat = "yyyy/MM/dd(ddd) HH:mm:ss"
         Me.DateFrom.Enabled = False
         Me.DateFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateFrom.Location = New System.Drawing.Point(COLW_ATTR, 48)
+        Me.DateFrom.Location = New System.Drawing.Point(40, 48)
         Me.DateFrom.Name = "DateFrom"
         Me.DateFrom.Size = New System.Drawing.Size(184, 19)
         Me.DateFrom.TabIndex = 2
@@ -896,7 +896,7 @@ Partial Public Class frmMain
         Me.dateNewTime_2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dateNewTime_2.Location = New System.Drawing.Point(128, 68)
         Me.dateNewTime_2.Name = "dateNewTime_2"
-        Me.dateNewTime_2.Size = New System.Drawing.Size(COLW_FILE, 19)
+        Me.dateNewTime_2.Size = New System.Drawing.Size(156, 19)
         Me.dateNewTime_2.TabIndex = 5
         '
         'dateNewTime_0
@@ -906,7 +906,7 @@ Partial Public Class frmMain
         Me.dateNewTime_0.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dateNewTime_0.Location = New System.Drawing.Point(128, 20)
         Me.dateNewTime_0.Name = "dateNewTime_0"
-        Me.dateNewTime_0.Size = New System.Drawing.Size(COLW_FILE, 19)
+        Me.dateNewTime_0.Size = New System.Drawing.Size(156, 19)
         Me.dateNewTime_0.TabIndex = 1
         '
         'dateNewTime_1
@@ -916,7 +916,7 @@ Partial Public Class frmMain
         Me.dateNewTime_1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dateNewTime_1.Location = New System.Drawing.Point(128, 44)
         Me.dateNewTime_1.Name = "dateNewTime_1"
-        Me.dateNewTime_1.Size = New System.Drawing.Size(COLW_FILE, 19)
+        Me.dateNewTime_1.Size = New System.Drawing.Size(156, 19)
         Me.dateNewTime_1.TabIndex = 3
         '
         'tabShift
@@ -1253,7 +1253,7 @@ Partial Public Class frmMain
         Me.boxProp_1.Controls.Add(Me.chkArchive)
         Me.boxProp_1.Controls.Add(Me.chkProp_1)
         Me.boxProp_1.Enabled = False
-        Me.boxProp_1.Location = New System.Drawing.Point(COLW_FILE, 32)
+        Me.boxProp_1.Location = New System.Drawing.Point(156, 32)
         Me.boxProp_1.Name = "boxProp_1"
         Me.boxProp_1.Size = New System.Drawing.Size(132, 72)
         Me.boxProp_1.TabIndex = 2

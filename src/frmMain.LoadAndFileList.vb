@@ -120,9 +120,9 @@ Partial Public Class frmMain
                    HorizontalAlignment.Left)
     LV.Columns.Add("属性", COLW_ATTR, _
                    HorizontalAlignment.Center)
-    LV.Columns.Add("更新日付", 175, _
+    LV.Columns.Add("更新日付", COLW_TIME, _
                    HorizontalAlignment.Left)
-    LV.Columns.Add("変更後", 175, _
+    LV.Columns.Add("変更後", COLW_TIME, _
                    HorizontalAlignment.Left)
     LV.HideSelection = False
     LV = Nothing
