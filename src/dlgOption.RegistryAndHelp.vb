@@ -4,8 +4,7 @@ Partial Public Class dlgOption
     Inherits System.Windows.Forms.Form
 
     Private Sub btnAddReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddReg.Click
-        ' 36 is Question (32) plus YesNo (4); DefaultButton2 makes No the default answer.
-        If MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を登録しますか?", 36 + MsgBoxStyle.DefaultButton2, "フレックスタイムスタンプ") _
+        If MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を登録しますか?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "フレックスタイムスタンプ") _
             = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -28,7 +27,7 @@ Partial Public Class dlgOption
                 regkey.SetValue("", """" + App.AppEXEFullPathName + """" + kCommandString)
                 regkey.Close()
 
-                MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を登録しました.", 64, "フレックスタイムスタンプ")
+                MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を登録しました.", MsgBoxStyle.Information, "フレックスタイムスタンプ")
             End If
         Catch ex As Exception
             MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を登録できませんでした." + vbCrLf + "このコマンドを正しく実行するためには管理者権限が必要です." & "( " & Err.Number & " )" + vbCrLf + "(Windows Vista では起動時に本ツールのショートカットアイコンを右クリックして '管理者として実行する(A)...' を選択してください.)", MsgBoxStyle.Exclamation, _
@@ -40,8 +39,7 @@ Partial Public Class dlgOption
     Private Sub Button1_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) _
                               Handles btnDeleteReg.Click
-        ' 36 is Question (32) plus YesNo (4), with No as the default.
-        If MsgBox("フォルダのショートカットメニューから フレックスタイムスタンプ を削除しますか?", 36 + MsgBoxStyle.DefaultButton2, "フレックスタイムスタンプ") _
+        If MsgBox("フォルダのショートカットメニューから フレックスタイムスタンプ を削除しますか?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "フレックスタイムスタンプ") _
             = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -53,7 +51,7 @@ Partial Public Class dlgOption
             ' Success is reported only when reopening read-only finds nothing left.
             regkey = Registry.ClassesRoot.OpenSubKey("Directory\shell\" + "shTimeStamp", False)
             If regkey Is Nothing Then
-                MsgBox("フォルダのショートカットメニューから フレックスタイムスタンプ を削除しました.", 64, "フレックスタイムスタンプ")
+                MsgBox("フォルダのショートカットメニューから フレックスタイムスタンプ を削除しました.", MsgBoxStyle.Information, "フレックスタイムスタンプ")
             End If
         Catch ex As Exception
             MsgBox("フォルダのショートカットメニューに フレックスタイムスタンプ を削除できませんでした." + vbCrLf + "このコマンドを正しく実行するためには管理者権限が必要です.( " & Err.Number & " )" + vbCrLf + "(Windows Vista では起動時に本ツールのショートカットアイコンを右クリックして '管理者として実行する(A)...' を選択してください.)", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")

@@ -413,15 +413,13 @@ Public Class dlgSub
     Private Sub mItemTopic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemTopic.Click
         HelpTopicOpen()
     End Sub
-    Const HELP_FILEPATH As Integer = &H80000001
-
     ''' <summary>
     ''' ヘルプトピックオープン
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub HelpTopicOpen()
         Dim param As HelpNavigator
-        param = CType(HELP_FILEPATH, HelpNavigator)
+        param = HelpNavigator.Topic
         Try
             ' Checking first gives a plain message when the help file is missing, instead of an
             ' exception from ShowHelp.
