@@ -15,9 +15,9 @@ Partial Public Class dlgOption
             regkey.SetValue("", kItemText)
             ' The caption is read back before the command key is written. If it doesn't match,
             ' no command key is made and no message is shown.
-            Dim b = (regkey.GetValue("").ToString = kItemText)
+            Dim bCaptionOK = (regkey.GetValue("").ToString = kItemText)
             regkey.Close()
-            If b Then
+            If bCaptionOK Then
                 ' The pieces give "<exe path>" "%1". Explorer puts the clicked folder's path
                 ' in %1, and the quotes keep paths with spaces as one argument each.
                 Const kCommandString As String = " ""%1"""
@@ -36,7 +36,7 @@ Partial Public Class dlgOption
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, _
+    Private Sub btnDeleteReg_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) _
                               Handles btnDeleteReg.Click
         If MsgBox("フォルダのショートカットメニューから フレックスタイムスタンプ を削除しますか?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "フレックスタイムスタンプ") _

@@ -9,7 +9,7 @@ Partial Public Class frmMain
 
 #Region " 項目操作 "
 
-    Private Sub IsItemSelected(ByVal IsSelect As Boolean)
+    Private Sub SetAllItemsSelected(ByVal IsSelect As Boolean)
         '全部選択,解除
         Dim Item As ListViewItem
 
@@ -21,19 +21,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAll.Click
-        IsItemSelected(True)
+        SetAllItemsSelected(True)
     End Sub
 
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
-        IsItemSelected(False)
+        SetAllItemsSelected(False)
     End Sub
 
     Private Sub mItemAllSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemAllSelect.Click
-        IsItemSelected(True)
+        SetAllItemsSelected(True)
     End Sub
 
     Private Sub mItemReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItemReset.Click
-        IsItemSelected(False)
+        SetAllItemsSelected(False)
     End Sub
 
     Private Sub HelpOpen()
@@ -418,14 +418,14 @@ Partial Public Class frmMain
 
         ' The calling handlers only check the box that changed. If parsing stops at a box that
         ' holds no number, that box and every later field stay 0, as in SetVersionTime.
-        Dim BaseYear(5) As Integer
+        Dim ShiftValue(5) As Integer
         Try
-            BaseYear(0) = CInt(UpDownY.Text)
-            BaseYear(1) = CInt(UpDownM.Text)
-            BaseYear(2) = CInt(UpDownD.Text)
-            BaseYear(3) = CInt(UpDownH.Text)
-            BaseYear(4) = CInt(UpDownMn.Text)
-            BaseYear(5) = CInt(UpDownS.Text)
+            ShiftValue(0) = CInt(UpDownY.Text)
+            ShiftValue(1) = CInt(UpDownM.Text)
+            ShiftValue(2) = CInt(UpDownD.Text)
+            ShiftValue(3) = CInt(UpDownH.Text)
+            ShiftValue(4) = CInt(UpDownMn.Text)
+            ShiftValue(5) = CInt(UpDownS.Text)
         Catch ex As Exception
         End Try
 
@@ -447,12 +447,12 @@ Partial Public Class frmMain
                     NewTime = EditDate
                 Else
                     '取得時刻を基に日付をずらす
-                    NewTime = DateAdd(DateInterval.Year, BaseYear(0), SourceDate)
-                    NewTime = DateAdd(DateInterval.Month, BaseYear(1), NewTime)
-                    NewTime = DateAdd(DateInterval.Day, BaseYear(2), NewTime)
-                    NewTime = DateAdd(DateInterval.Hour, BaseYear(3), NewTime)
-                    NewTime = DateAdd(DateInterval.Minute, BaseYear(4), NewTime)
-                    NewTime = DateAdd(DateInterval.Second, BaseYear(5), NewTime)
+                    NewTime = DateAdd(DateInterval.Year, ShiftValue(0), SourceDate)
+                    NewTime = DateAdd(DateInterval.Month, ShiftValue(1), NewTime)
+                    NewTime = DateAdd(DateInterval.Day, ShiftValue(2), NewTime)
+                    NewTime = DateAdd(DateInterval.Hour, ShiftValue(3), NewTime)
+                    NewTime = DateAdd(DateInterval.Minute, ShiftValue(4), NewTime)
+                    NewTime = DateAdd(DateInterval.Second, ShiftValue(5), NewTime)
                 End If
 
                 Item.SubItems(4).Text = Format(NewTime, "yyyy/MM/dd(ddd) HH:mm:ss") '編集時刻
@@ -466,7 +466,7 @@ Partial Public Class frmMain
 #Region " 時刻・日付修正：バージョン情報モード "
 
     Private Sub SetVersionTime()
-        Dim BaseYear(5) As Integer
+        Dim ShiftValue(5) As Integer
         Dim NewTime As DateTime
         Dim WorkPathItem As String
         Dim SourceDate As DateTime
@@ -477,12 +477,12 @@ Partial Public Class frmMain
             ' If parsing stops at a box, that box and every later field stay 0. Those units are
             ' then not shifted.
             Try
-                BaseYear(0) = CInt(UpDownY.Text)
-                BaseYear(1) = CInt(UpDownM.Text)
-                BaseYear(2) = CInt(UpDownD.Text)
-                BaseYear(3) = CInt(UpDownH.Text)
-                BaseYear(4) = CInt(UpDownMn.Text)
-                BaseYear(5) = CInt(UpDownS.Text)
+                ShiftValue(0) = CInt(UpDownY.Text)
+                ShiftValue(1) = CInt(UpDownM.Text)
+                ShiftValue(2) = CInt(UpDownD.Text)
+                ShiftValue(3) = CInt(UpDownH.Text)
+                ShiftValue(4) = CInt(UpDownMn.Text)
+                ShiftValue(5) = CInt(UpDownS.Text)
 
 
             Catch ex As Exception
@@ -540,12 +540,12 @@ Partial Public Class frmMain
                         Else
                             'シフトモード
                             '取得時刻を基に日付をずらす
-                            NewTime = DateAdd(DateInterval.Year, BaseYear(0), SourceDate)
-                            NewTime = DateAdd(DateInterval.Month, BaseYear(1), NewTime)
-                            NewTime = DateAdd(DateInterval.Day, BaseYear(2), NewTime)
-                            NewTime = DateAdd(DateInterval.Hour, BaseYear(3), NewTime)
-                            NewTime = DateAdd(DateInterval.Minute, BaseYear(4), NewTime)
-                            NewTime = DateAdd(DateInterval.Second, BaseYear(5), NewTime)
+                            NewTime = DateAdd(DateInterval.Year, ShiftValue(0), SourceDate)
+                            NewTime = DateAdd(DateInterval.Month, ShiftValue(1), NewTime)
+                            NewTime = DateAdd(DateInterval.Day, ShiftValue(2), NewTime)
+                            NewTime = DateAdd(DateInterval.Hour, ShiftValue(3), NewTime)
+                            NewTime = DateAdd(DateInterval.Minute, ShiftValue(4), NewTime)
+                            NewTime = DateAdd(DateInterval.Second, ShiftValue(5), NewTime)
                         End If
 
                         '更新時刻を代入

@@ -23,17 +23,16 @@ Partial Public Class frmMain
 		Dim lngCount As Integer 'カウント用
 		Dim idxEscapeExt As Integer
 		Dim idxToken As Integer
-		Dim intFilter() As Integer 'フィルタ用
+		Dim intShift() As Integer 'シフト用
 		Dim MaskType As String
 		Dim strToken() As String 'トークン
 		Dim idxWorkPath As Integer
-		Dim dtmCreationTime As Date 'ファイルの最終更新日時
+		Dim dtmLastWriteTime As Date 'ファイルの最終更新日時
 		Dim dtmNewTime As Date 'ファイルの新しい日時
 		Dim bFileMatch As Boolean 'ファイルが条件付きの場合,マッチしている
 		Dim dtmAssyVer As Date 'AssemblyVersion
-		Dim idxDirctries As Integer
 		Dim lngAttributes As FileAttributes 'プロパティ
-		Dim liCreationTime As Integer '施行時刻 "hhmmss"を数値化
+		Dim liLastWriteTime As Integer '施行時刻 "hhmmss"を数値化
 		Dim liTimeFrom As Integer '開始時刻 "hhmmss"を数値化
 		Dim liTimeTo As Integer '終了時刻 "hhmmss"を数値化
 
@@ -63,15 +62,15 @@ Partial Public Class frmMain
 		ReDim strTargetFiles(lngCount)
 		' Offsets stay 0 outside shift mode. A non-numeric field ends parsing at that field, so it
 		' and the fields after it stay 0.
-		ReDim intFilter(5)
+		ReDim intShift(5)
 		If UpdateMode = "シフト" Then
 			Try
-				intFilter(0) = CInt(Me.UpDownY.Text)
-				intFilter(1) = CInt(Me.UpDownM.Text)
-				intFilter(2) = CInt(Me.UpDownD.Text)
-				intFilter(3) = CInt(Me.UpDownH.Text)
-				intFilter(4) = CInt(Me.UpDownMn.Text)
-				intFilter(5) = CInt(Me.UpDownS.Text)
+				intShift(0) = CInt(Me.UpDownY.Text)
+				intShift(1) = CInt(Me.UpDownM.Text)
+				intShift(2) = CInt(Me.UpDownD.Text)
+				intShift(3) = CInt(Me.UpDownH.Text)
+				intShift(4) = CInt(Me.UpDownMn.Text)
+				intShift(5) = CInt(Me.UpDownS.Text)
 			Catch oExcept As Exception
 			End Try
 		End If
@@ -101,21 +100,21 @@ Partial Public Class frmMain
 							' box only hits when its text is written that way, e.g. ".tmp".
 							strExt = LCase(Path.GetExtension(strWorkPath))
 							'拡張子判定
-							For idxDirctries = 0 To 11
-								If strEscapeExt(idxDirctries) <> "" Then
-									bFileMatch = (strExt = strEscapeExt(idxDirctries))
+							For idxEscapeExt = 0 To 11
+								If strEscapeExt(idxEscapeExt) <> "" Then
+									bFileMatch = (strExt = strEscapeExt(idxEscapeExt))
 								End If
 								If bFileMatch = True Then
 									Exit For
 								End If
-							Next idxDirctries
+							Next idxEscapeExt
 							If bFileMatch = False Then
 								'対象ファイルの場合は
-								dtmCreationTime = File.GetLastWriteTime(strWorkPath)
+								dtmLastWriteTime = File.GetLastWriteTime(strWorkPath)
 								' All date and time filters test the last write time.
 								If chkDay.Checked Then
 									'日付指定だった場合
-									If Format(dtmCreationTime, "yyyy/MM/dd") <> Format(DateFilter_Day.Value, "yyyy/MM/dd") Then
+									If Format(dtmLastWriteTime, "yyyy/MM/dd") <> Format(DateFilter_Day.Value, "yyyy/MM/dd") Then
 										'日付が一致しない場合
 										bFileMatch = True
 									End If
@@ -123,26 +122,26 @@ Partial Public Class frmMain
 									'期間指定だった場合
 									If chkBefore.Checked Then
 										'以前モードの場合
-										If dtmCreationTime > DateFrom.Value Then
+										If dtmLastWriteTime > DateFrom.Value Then
 											'日付が終了日より大きい(新しい)
 											bFileMatch = True
 										End If
 									ElseIf chkAfter.Checked Then
 										'固定以降モードの場合
-										If dtmCreationTime < DateFrom.Value Then
+										If dtmLastWriteTime < DateFrom.Value Then
 											'日付が開始日より小さい(古い)
 											bFileMatch = True
 										End If
 									Else
 										' Both ends of the period are kept.
-										If dtmCreationTime < DateFrom.Value Or dtmCreationTime > DateTo.Value Then
+										If dtmLastWriteTime < DateFrom.Value Or dtmLastWriteTime > DateTo.Value Then
 											bFileMatch = True
 										End If
 									End If
 								End If
 								If chkTimeSpan.Checked And bFileMatch = False Then
 									'時刻フィルタの設定がある場合
-									liCreationTime = CInt(Format(dtmCreationTime, "HHmmss"))
+									liLastWriteTime = CInt(Format(dtmLastWriteTime, "HHmmss"))
 									liTimeFrom = CInt(Format(TimeFrom.Value, "HHmmss"))
 									liTimeTo = CInt(Format(TimeTo.Value, "HHmmss"))
 									' When From is not above To, this is an ordinary range and
@@ -150,7 +149,7 @@ Partial Public Class frmMain
 									' second.
 									If liTimeFrom <= liTimeTo Then
 										'通常の条件式
-										If liCreationTime < liTimeFrom Or liCreationTime > liTimeTo Then
+										If liLastWriteTime < liTimeFrom Or liLastWriteTime > liTimeTo Then
 											''時間範囲外の場合
 											bFileMatch = True
 										End If
@@ -158,7 +157,7 @@ Partial Public Class frmMain
 										' Otherwise the range wraps past midnight. From 220000 and
 										' To 30000 keep 22:00:00–23:59:59 and 00:00:00–03:00:00
 										' and drop 12:00:00.
-										If liCreationTime < liTimeFrom And liCreationTime > liTimeTo Then
+										If liLastWriteTime < liTimeFrom And liLastWriteTime > liTimeTo Then
 											''時間範囲外の場合
 											bFileMatch = True
 										End If
@@ -208,15 +207,15 @@ Partial Public Class frmMain
 										' day before a 28-day February lands on the 1st, while
 										' adding the day first gives the 28th. UpdateFiles uses
 										' the same order so the preview matches.
-										dtmNewTime = DateAdd(DateInterval.Year, intFilter(0), dtmCreationTime)
-										dtmNewTime = DateAdd(DateInterval.Month, intFilter(1), dtmNewTime)
-										dtmNewTime = DateAdd(DateInterval.Day, intFilter(2), dtmNewTime)
-										dtmNewTime = DateAdd(DateInterval.Hour, intFilter(3), dtmNewTime)
+										dtmNewTime = DateAdd(DateInterval.Year, intShift(0), dtmLastWriteTime)
+										dtmNewTime = DateAdd(DateInterval.Month, intShift(1), dtmNewTime)
+										dtmNewTime = DateAdd(DateInterval.Day, intShift(2), dtmNewTime)
+										dtmNewTime = DateAdd(DateInterval.Hour, intShift(3), dtmNewTime)
 										' Minute and second offsets apply only when IsUseMinute is
 										' on, even if their fields hold values.
 										If appSettings.IsUseMinute = True Then
-											dtmNewTime = DateAdd(DateInterval.Minute, intFilter(4), dtmNewTime)
-											dtmNewTime = DateAdd(DateInterval.Second, intFilter(5), dtmNewTime)
+											dtmNewTime = DateAdd(DateInterval.Minute, intShift(4), dtmNewTime)
+											dtmNewTime = DateAdd(DateInterval.Second, intShift(5), dtmNewTime)
 										End If
 									End If
 									' For .exe and .dll files, the file major version becomes the
@@ -229,12 +228,12 @@ Partial Public Class frmMain
 										ReDim strAssyVerSp(1)
 										strAssyVerSp(0) = vi.FileMajorPart.ToString
 										strAssyVerSp(1) = vi.FileMinorPart.ToString
-										If IsDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
-											dtmAssyVer = CDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
+										If IsDate(Format(dtmLastWriteTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
+											dtmAssyVer = CDate(Format(dtmLastWriteTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
 											dtmNewTime = dtmAssyVer
 										End If
 									End If
-									.Items(lngCount).SubItems.Add(Format(dtmCreationTime, "yyyy/MM/dd(ddd) HH:mm:ss")) '最終更新日時
+									.Items(lngCount).SubItems.Add(Format(dtmLastWriteTime, "yyyy/MM/dd(ddd) HH:mm:ss")) '最終更新日時
 									.Items(lngCount).SubItems.Add(Format(dtmNewTime, "yyyy/MM/dd(ddd) HH:mm:ss")) '(更新後)
 
 									' The first matching setting wins, so an extension listed in
@@ -303,14 +302,14 @@ Partial Public Class frmMain
         Dim bReadOnly As Boolean
         Dim bWriteOK As Boolean
         Dim strErrors As String
-        Dim intFilter() As Integer
+        Dim intShift() As Integer
         Dim oItem As ListViewItem
         Dim strFileName As String
         Dim strFileDir As String
         Dim strRead As String
         Dim lngAttributes As FileAttributes 'プロパティ
-        Dim dtmCreationTime As Date
-        Dim strWorkDate() As Date
+        Dim dtmLastWriteTime As Date
+        Dim dtmWorkDate() As Date
         Dim dtmUpdateTime As Date
         Dim lngCount As Integer
         Dim lngIndex As Integer
@@ -366,20 +365,20 @@ Partial Public Class frmMain
         btnReset.Enabled = False
         btnRet.Enabled = False
         bError = False
-        ReDim strWorkDate(2)
+        ReDim dtmWorkDate(2)
 
-        'フィルタ
-        ReDim intFilter(5)
+        'シフト
+        ReDim intShift(5)
         ' Minute and second offsets stay 0 unless IsUseMinute is on. As in GetFileNames, a
         ' non-numeric field ends parsing, so it and the fields after it stay 0.
         Try
-            intFilter(0) = CInt(Me.UpDownY.Text)
-            intFilter(1) = CInt(Me.UpDownM.Text)
-            intFilter(2) = CInt(Me.UpDownD.Text)
-            intFilter(3) = CInt(Me.UpDownH.Text)
+            intShift(0) = CInt(Me.UpDownY.Text)
+            intShift(1) = CInt(Me.UpDownM.Text)
+            intShift(2) = CInt(Me.UpDownD.Text)
+            intShift(3) = CInt(Me.UpDownH.Text)
             If appSettings.IsUseMinute = True Then
-                intFilter(4) = CInt(Me.UpDownMn.Text)
-                intFilter(5) = CInt(Me.UpDownS.Text)
+                intShift(4) = CInt(Me.UpDownMn.Text)
+                intShift(5) = CInt(Me.UpDownS.Text)
             End If
         Catch oExcept As Exception
         End Try
@@ -426,22 +425,22 @@ Partial Public Class frmMain
                             Dim bAssemblyV As Boolean = False
                             ' Read before any Set call below, so shifts start from the original
                             ' write time.
-                            dtmCreationTime = File.GetLastWriteTime(strRead)
+                            dtmLastWriteTime = File.GetLastWriteTime(strRead)
                             If UpdateMode = "同一日時" Then
                                 'ファイルから時刻を取得する場合
-                                strWorkDate(0) = dateNewTime_0.Value
-                                strWorkDate(1) = dateNewTime_1.Value
-                                strWorkDate(2) = dateNewTime_2.Value
+                                dtmWorkDate(0) = dateNewTime_0.Value
+                                dtmWorkDate(1) = dateNewTime_1.Value
+                                dtmWorkDate(2) = dateNewTime_2.Value
                             Else
                                 ' Only the write time is shifted here; creation and access times
                                 ' are derived in the write branch.
-                                strWorkDate(1) = DateAdd(DateInterval.Year, intFilter(0), dtmCreationTime)
-                                strWorkDate(1) = DateAdd(DateInterval.Month, intFilter(1), strWorkDate(1))
-                                strWorkDate(1) = DateAdd(DateInterval.Day, intFilter(2), strWorkDate(1))
-                                strWorkDate(1) = DateAdd(DateInterval.Hour, intFilter(3), strWorkDate(1))
+                                dtmWorkDate(1) = DateAdd(DateInterval.Year, intShift(0), dtmLastWriteTime)
+                                dtmWorkDate(1) = DateAdd(DateInterval.Month, intShift(1), dtmWorkDate(1))
+                                dtmWorkDate(1) = DateAdd(DateInterval.Day, intShift(2), dtmWorkDate(1))
+                                dtmWorkDate(1) = DateAdd(DateInterval.Hour, intShift(3), dtmWorkDate(1))
                                 If appSettings.IsUseMinute = True Then
-                                    strWorkDate(1) = DateAdd(DateInterval.Minute, intFilter(4), strWorkDate(1))
-                                    strWorkDate(1) = DateAdd(DateInterval.Second, intFilter(5), strWorkDate(1))
+                                    dtmWorkDate(1) = DateAdd(DateInterval.Minute, intShift(4), dtmWorkDate(1))
+                                    dtmWorkDate(1) = DateAdd(DateInterval.Second, intShift(5), dtmWorkDate(1))
                                 End If
                             End If
                             If chkUseVersion.Checked = True AndAlso (LCase(Path.GetExtension(strRead)) = ".exe" Or LCase(Path.GetExtension(strRead)) = ".dll") Then
@@ -449,11 +448,11 @@ Partial Public Class frmMain
                                 ReDim strAssyVerSp(1)
                                 strAssyVerSp(0) = vi.FileMajorPart.ToString
                                 strAssyVerSp(1) = vi.FileMinorPart.ToString
-                                If IsDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
-                                    dtmAssyVer = CDate(Format(dtmCreationTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
+                                If IsDate(Format(dtmLastWriteTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0") = True Then
+                                    dtmAssyVer = CDate(Format(dtmLastWriteTime, "yyyy/MM/dd") & " " & strAssyVerSp(0) & ":" & strAssyVerSp(1) & ":0")
                                     'バージョンに時刻を設定する場合は内部を退避
                                     For cnt As Integer = 0 To 2
-                                        strWorkDate(cnt) = dtmAssyVer
+                                        dtmWorkDate(cnt) = dtmAssyVer
                                     Next
                                     bAssemblyV = True
                                 End If
@@ -471,20 +470,20 @@ Partial Public Class frmMain
                                         ' With optAwase_1, creation and access take the write-time
                                         ' picker value instead of their own.
                                         If optAwase_1.Checked Then
-                                            File.SetCreationTime(strRead, strWorkDate(1))
+                                            File.SetCreationTime(strRead, dtmWorkDate(1))
                                         Else
-                                            File.SetCreationTime(strRead, strWorkDate(0))
+                                            File.SetCreationTime(strRead, dtmWorkDate(0))
                                         End If
                                     End If
                                     If chkIdt_1.Checked Then
-                                        File.SetLastWriteTime(strRead, strWorkDate(1))
-                                        oItem.SubItems(3).Text = Format(strWorkDate(1), "yyyy/MM/dd(ddd) HH:mm:ss")
+                                        File.SetLastWriteTime(strRead, dtmWorkDate(1))
+                                        oItem.SubItems(3).Text = Format(dtmWorkDate(1), "yyyy/MM/dd(ddd) HH:mm:ss")
                                     End If
                                     If chkIdt_2.Checked Then
                                         If optAwase_1.Checked Then
-                                            File.SetLastAccessTime(strRead, strWorkDate(1))
+                                            File.SetLastAccessTime(strRead, dtmWorkDate(1))
                                         Else
-                                            File.SetLastAccessTime(strRead, strWorkDate(2))
+                                            File.SetLastAccessTime(strRead, dtmWorkDate(2))
                                         End If
                                     End If
                                 Else
@@ -495,50 +494,50 @@ Partial Public Class frmMain
                                         If bAssemblyV = False Then
                                             ' The new creation time is the last write time
                                             ' shifted, not the current creation time shifted.
-                                            strWorkDate(0) = File.GetLastWriteTime(strRead)
-                                            strWorkDate(0) = DateAdd(DateInterval.Year, intFilter(0), strWorkDate(0))
-                                            strWorkDate(0) = DateAdd(DateInterval.Month, intFilter(1), strWorkDate(0))
-                                            strWorkDate(0) = DateAdd(DateInterval.Day, intFilter(2), strWorkDate(0))
-                                            strWorkDate(0) = DateAdd(DateInterval.Hour, intFilter(3), strWorkDate(0))
+                                            dtmWorkDate(0) = File.GetLastWriteTime(strRead)
+                                            dtmWorkDate(0) = DateAdd(DateInterval.Year, intShift(0), dtmWorkDate(0))
+                                            dtmWorkDate(0) = DateAdd(DateInterval.Month, intShift(1), dtmWorkDate(0))
+                                            dtmWorkDate(0) = DateAdd(DateInterval.Day, intShift(2), dtmWorkDate(0))
+                                            dtmWorkDate(0) = DateAdd(DateInterval.Hour, intShift(3), dtmWorkDate(0))
                                             If appSettings.IsUseMinute = True Then
-                                                strWorkDate(0) = DateAdd(DateInterval.Minute, intFilter(4), strWorkDate(0))
-                                                strWorkDate(0) = DateAdd(DateInterval.Second, intFilter(5), strWorkDate(0))
+                                                dtmWorkDate(0) = DateAdd(DateInterval.Minute, intShift(4), dtmWorkDate(0))
+                                                dtmWorkDate(0) = DateAdd(DateInterval.Second, intShift(5), dtmWorkDate(0))
                                             End If
                                         End If
-                                        File.SetCreationTime(strRead, strWorkDate(0))
+                                        File.SetCreationTime(strRead, dtmWorkDate(0))
                                     End If
                                     If chkUpdate_1.Checked Then
-                                        File.SetLastWriteTime(strRead, strWorkDate(1))
-                                        oItem.SubItems(3).Text = Format(strWorkDate(1), "yyyy/MM/dd(ddd) HH:mm:ss")
+                                        File.SetLastWriteTime(strRead, dtmWorkDate(1))
+                                        oItem.SubItems(3).Text = Format(dtmWorkDate(1), "yyyy/MM/dd(ddd) HH:mm:ss")
                                         ' The preview column advances by the same offset, showing
                                         ' what a further run would produce; with a version time it
                                         ' stays as it was.
                                         dtmUpdateTime = CDate(oItem.SubItems(4).Text)
                                         If bAssemblyV = False Then
-                                            dtmUpdateTime = DateAdd(DateInterval.Year, intFilter(0), dtmUpdateTime)
-                                            dtmUpdateTime = DateAdd(DateInterval.Month, intFilter(1), dtmUpdateTime)
-                                            dtmUpdateTime = DateAdd(DateInterval.Day, intFilter(2), dtmUpdateTime)
-                                            dtmUpdateTime = DateAdd(DateInterval.Hour, intFilter(3), dtmUpdateTime)
+                                            dtmUpdateTime = DateAdd(DateInterval.Year, intShift(0), dtmUpdateTime)
+                                            dtmUpdateTime = DateAdd(DateInterval.Month, intShift(1), dtmUpdateTime)
+                                            dtmUpdateTime = DateAdd(DateInterval.Day, intShift(2), dtmUpdateTime)
+                                            dtmUpdateTime = DateAdd(DateInterval.Hour, intShift(3), dtmUpdateTime)
                                             If appSettings.IsUseMinute = True Then
-                                                dtmUpdateTime = DateAdd(DateInterval.Minute, intFilter(4), dtmUpdateTime)
-                                                dtmUpdateTime = DateAdd(DateInterval.Second, intFilter(5), dtmUpdateTime)
+                                                dtmUpdateTime = DateAdd(DateInterval.Minute, intShift(4), dtmUpdateTime)
+                                                dtmUpdateTime = DateAdd(DateInterval.Second, intShift(5), dtmUpdateTime)
                                             End If
                                         End If
                                         oItem.SubItems.Item(4).Text = Format(dtmUpdateTime, "yyyy/MM/dd(ddd) HH:mm:ss")
                                     End If
                                     If chkUpdate_2.Checked Then
                                         If bAssemblyV = False Then
-                                            strWorkDate(2) = File.GetLastAccessTime(strRead)
-                                            strWorkDate(2) = DateAdd(DateInterval.Year, intFilter(0), strWorkDate(2))
-                                            strWorkDate(2) = DateAdd(DateInterval.Month, intFilter(1), strWorkDate(2))
-                                            strWorkDate(2) = DateAdd(DateInterval.Day, intFilter(2), strWorkDate(2))
-                                            strWorkDate(2) = DateAdd(DateInterval.Hour, intFilter(3), strWorkDate(2))
+                                            dtmWorkDate(2) = File.GetLastAccessTime(strRead)
+                                            dtmWorkDate(2) = DateAdd(DateInterval.Year, intShift(0), dtmWorkDate(2))
+                                            dtmWorkDate(2) = DateAdd(DateInterval.Month, intShift(1), dtmWorkDate(2))
+                                            dtmWorkDate(2) = DateAdd(DateInterval.Day, intShift(2), dtmWorkDate(2))
+                                            dtmWorkDate(2) = DateAdd(DateInterval.Hour, intShift(3), dtmWorkDate(2))
                                             If appSettings.IsUseMinute = True Then
-                                                strWorkDate(2) = DateAdd(DateInterval.Minute, intFilter(4), strWorkDate(2))
-                                                strWorkDate(2) = DateAdd(DateInterval.Second, intFilter(5), strWorkDate(2))
+                                                dtmWorkDate(2) = DateAdd(DateInterval.Minute, intShift(4), dtmWorkDate(2))
+                                                dtmWorkDate(2) = DateAdd(DateInterval.Second, intShift(5), dtmWorkDate(2))
                                             End If
                                         End If
-                                        File.SetLastAccessTime(strRead, strWorkDate(2))
+                                        File.SetLastAccessTime(strRead, dtmWorkDate(2))
                                     End If
                                 End If
                                 '#########################################################################################
