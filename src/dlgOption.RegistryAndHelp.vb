@@ -67,8 +67,7 @@ Partial Public Class dlgOption
         txtEscapeExt_10.Enter
         ' One handler serves all 21 extension boxes, so sender must be a TextBox. Selecting
         ' everything lets typing replace the whole entry.
-        Dim txt As TextBox = CType(sender, TextBox)
-        txt.SelectAll()
+        CType(sender, TextBox).SelectAll()
     End Sub
 #End Region
 
@@ -99,13 +98,12 @@ Partial Public Class dlgOption
     End Sub
 
     Private Sub HelpTopicOpen()
-        Dim helpNavi As System.Windows.Forms.HelpNavigator = System.Windows.Forms.HelpNavigator.Topic
         Try
             If IO.File.Exists(helpfile) Then
                 ' "::/" addresses a page inside the compiled help file; "#sub" jumps to an
                 ' anchor on that page.
                 Dim topic As String = helpfile + "::/_RESOURCE/option.html#sub"
-                System.Windows.Forms.Help.ShowHelp(Me, helpfile, helpNavi, topic)
+                System.Windows.Forms.Help.ShowHelp(Me, helpfile, System.Windows.Forms.HelpNavigator.Topic, topic)
             Else
                 MsgBox("ヘルプファイルがありません。", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")
             End If

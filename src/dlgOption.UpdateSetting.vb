@@ -381,11 +381,9 @@ Partial Public Class dlgOption
 		' The dialog opens on the swatch's current colour, so confirming without a change keeps
 		' it.
 		di.Color = lblColors(i).BackColor
-		Dim MyDialogResult As DialogResult
-		MyDialogResult = di.ShowDialog()
 		' Only OK changes the swatch. A changed BackColor raises BackColorChanged, which enables
 		' the apply buttons.
-		If MyDialogResult = System.Windows.Forms.DialogResult.OK Then
+		If di.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 			lblColors(i).BackColor = di.Color
 		End If
 	End Sub

@@ -16,7 +16,6 @@ Public Class dlgSub
 
     Private Sub dlgSub_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim FileAttrib As FileAttributes
-        Dim foundlink As Boolean = False
 
         strPathName = Me.lblPath.Text
         strFileName = Me.txtFileName.Text
@@ -59,7 +58,6 @@ Public Class dlgSub
     Private Sub UpdateFiles()
 
         Dim lngFactor As Integer    '時計合わせ時間
-        Dim bAttrChange As Boolean  '属性変更要否
         Dim blnErr As Boolean       '属性変更エラー時はCloseしない
         Dim bNameChange As Boolean  '名前変更の場合
         Dim EditTime As Date        '更新時刻
@@ -69,11 +67,10 @@ Public Class dlgSub
         Dim chg_message As String
         Dim chg_item As Boolean
 
-        bAttrChange = False
         blnErr = False
         ' This compares against the name read at load, so only an edited text box counts as a
         ' rename.
-        bNameChange = CBool(strFileName <> txtFileName.Text)
+        bNameChange = (strFileName <> txtFileName.Text)
         chg_item = False
 
         If Me.chkUpdate_0.Checked Then chg_item = True
@@ -106,7 +103,6 @@ Public Class dlgSub
             Exit Sub
         End If
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        bAttrChange = False
         ' The new modification time is used alone when all three are matched to it.
         EditTime = DateTimePicker3.Value
         ' This is the hour offset from the main window. With EditTime at 10:00 and a value of 9,
@@ -276,7 +272,6 @@ Public Class dlgSub
         Dim ver() As String '分解した数字を入れる
         Dim fileDate As String  '変換に使う日付
         Dim fileTime As String  '変換に使う時刻
-        Dim newDate As Date     '更新日時
 
         fileDate = Format(Me.DateTimePicker3.Value, "yyyy/MM/dd")
         ' The file version's major part becomes the hour and the minor part the minute, on the
@@ -285,8 +280,7 @@ Public Class dlgSub
         ver = New String() {vi.FileMajorPart.ToString, vi.FileMinorPart.ToString}
         fileTime = fileDate & " " & ver(0) & ":" & ver(1)
         If IsDate(fileTime & ":0") Then
-            newDate = CDate(fileTime & ":0")
-            Me.DateTimePicker3.Value = newDate
+            Me.DateTimePicker3.Value = CDate(fileTime & ":0")
         Else
             MsgBox("時刻に変換できません.", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")
         End If
@@ -418,13 +412,11 @@ Public Class dlgSub
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub HelpTopicOpen()
-        Dim param As HelpNavigator
-        param = HelpNavigator.Topic
         Try
             ' Checking first gives a plain message when the help file is missing, instead of an
             ' exception from ShowHelp.
             If File.Exists(helpfile) Then
-                Help.ShowHelp(Me, helpfile, param, helpfile & "::/_RESOURCE/manual.html#sub")
+                Help.ShowHelp(Me, helpfile, HelpNavigator.Topic, helpfile & "::/_RESOURCE/manual.html#sub")
             Else
                 MsgBox("ヘルプファイルがありません。", _
                     MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")

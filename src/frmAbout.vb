@@ -53,11 +53,8 @@ Public Class frmAbout
         Const FACTOR_MEGABYTE As Integer = 1024 * 1024
         Const FACTOR_KILOBYTE As Integer = 1024
 
-        Dim DblTemp As Double
-        Dim lngTemp As Long
 
         Dim lDrive As String        ' ドライブ
-        Dim objWMIService As ManagementScope = Nothing
         Dim objItems As ManagementObjectCollection = Nothing
         Dim ObjItem As ManagementObject
         Dim objRPM As ManagementClass
@@ -78,8 +75,8 @@ Public Class frmAbout
 
         ' Bytes to megabytes, e.g. 2,147,483,648 / 1,048,576 formats as "2,048.00"; a size left at
         ' 0 formats as ".00", which Load tests for.
-        sDiskSize = Format((CDbl(CLng(llngDiskSize.ToString)) / lintFactor), "#,###.00")
-        sFreeSpace = Format((CDbl(CLng(llngFreeSpace.ToString)) / lintFactor), "#,###.00")
+        sDiskSize = Format(llngDiskSize / lintFactor, "#,###.00")
+        sFreeSpace = Format(llngFreeSpace / lintFactor, "#,###.00")
         sRuntimeVer = System.Runtime.InteropServices.RuntimeEnvironment.GetSystemVersion()
 
         'OSから情報取得
@@ -88,8 +85,8 @@ Public Class frmAbout
             sOsVer = ObjItem("version").ToString                                'OSのバージョン番号
             sOsBuild = ObjItem("buildnumber").ToString                          'OSのビルド番号  
             '物理メモリのサイズ計算
-            sMemSize = Format(CDbl(CLng(ObjItem("TotalVisibleMemorySize").ToString) / 1024), "#,###.00")
-            sMemFreeSpace = Format(CDbl(CLng(ObjItem("FreePhysicalMemory").ToString) / 1024), "#,###.00")
+            sMemSize = Format(CLng(ObjItem("TotalVisibleMemorySize").ToString) / FACTOR_KILOBYTE, "#,###.00")
+            sMemFreeSpace = Format(CLng(ObjItem("FreePhysicalMemory").ToString) / FACTOR_KILOBYTE, "#,###.00")
         Next
 
     End Sub

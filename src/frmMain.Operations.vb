@@ -37,13 +37,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HelpOpen()
-        Dim HelpType As HelpNavigator
-        HelpType = HelpNavigator.Topic
-
         Try
             If System.IO.File.Exists(helpfile) Then
                 ' The topic is addressed inside the help file with the "::/" path form.
-                Help.ShowHelp(Me, helpfile, HelpType, helpfile & "::/_RESOURCE/Index1.html")
+                Help.ShowHelp(Me, helpfile, HelpNavigator.Topic, helpfile & "::/_RESOURCE/Index1.html")
             Else
                 MsgBox("ヘルプファイルがありません。", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")
                 Exit Sub
@@ -92,12 +89,9 @@ Partial Public Class frmMain
 #Region " フォルダ操作 "
 
     Private Sub HelpTopicOpen()
-        Dim HelpType As HelpNavigator
-        HelpType = HelpNavigator.Topic
-
         Try
             If System.IO.File.Exists(helpfile) Then
-                Help.ShowHelp(Me, helpfile, HelpType, helpfile & "::/_RESOURCE/manual.html")
+                Help.ShowHelp(Me, helpfile, HelpNavigator.Topic, helpfile & "::/_RESOURCE/manual.html")
             Else
                 MsgBox("ヘルプファイルがありません。", MsgBoxStyle.Exclamation, "フレックスタイムスタンプ")
                 Exit Sub
