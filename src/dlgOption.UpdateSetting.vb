@@ -1,6 +1,5 @@
 Partial Public Class dlgOption
 	Inherits System.Windows.Forms.Form
-	'Hotfix5添加
 	Private Sub UpdateSetting()
 		' Copies every dialog field into appSettings and then rebuilds the owner window's lists,
 		' checkboxes and time fields from those values. The owner must be a frmMain; with no
@@ -10,7 +9,6 @@ Partial Public Class dlgOption
 		appSettings.IsMaskAndRefresh = Me.chkMaskRefresh.Checked
 		appSettings.IsReadOnlyUpdate = Me.chkReadOnly.Checked
 		appSettings.IsDropFileMode = Me.chkDropFileMode.Checked
-		'Hotfix addin //
 		appSettings.IsReadLimit = Me.chkLimit.Checked
 		' Empty or non-numeric text falls back to 1000. CInt rounds fractional input, so "1.5"
 		' becomes 2. A number outside Integer range passes IsNumeric but makes CInt throw
@@ -72,7 +70,6 @@ Partial Public Class dlgOption
 				.UpDownS.Text = "0"
 			End If
 		End With
-		'Hotfix addin //
 		appSettings.PathMask0 = Me.txtMask_0.Text
 		appSettings.PathMask1 = Me.txtMask_1.Text
 		appSettings.PathMask2 = Me.txtMask_2.Text
@@ -371,7 +368,7 @@ Partial Public Class dlgOption
 	End Sub
 
 	Private Sub btnSelColor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSelColor_0.Click, btnSelColor_1.Click, btnSelColor_2.Click, btnSelColor_3.Click, btnSelColor_4.Click, btnSelColor_5.Click, btnSelColor_6.Click, btnSelColor_7.Click, btnSelColor_8.Click, btnSelColor_9.Click
-		'Hotfix5 又出错了。要使一个色块的颜色发生变化，必须这种方法，在循环中不行
+		' 色見本の色はボタンごとにこの方法で変える (ループの中では変わらない)
 		Dim di As New ColorDialog()
 		' The button's Tag must convert to an index from 0 to 9 in lblColors. That index ties each
 		' button to its swatch.
@@ -394,7 +391,6 @@ Partial Public Class dlgOption
 	''' </summary>
 	Private Sub chkAllSelect_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
 		chkAllSelect.CheckedChanged, chkDropFileMode.CheckedChanged, chkMaskRefresh.CheckedChanged, chkReadOnly.CheckedChanged, chkVersionToTime.CheckedChanged, chkLimit.CheckedChanged, chkUseMinute.CheckedChanged
-		'Hotfix5
 		btnUpdate.Enabled = True
 		btnRet.Enabled = True
 	End Sub
