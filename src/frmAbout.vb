@@ -57,7 +57,7 @@ Public Class frmAbout
         Dim lDrive As String        ' ドライブ
         Dim objItems As ManagementObjectCollection = Nothing
         Dim ObjItem As ManagementObject
-        Dim objRPM As ManagementClass
+        Dim objOsClass As ManagementClass
         Dim objLDisk As ManagementObject
 
         Dim llngDiskSize As ULong   ' ドライブの容量
@@ -66,8 +66,8 @@ Public Class frmAbout
 
         ' ドライブから情報取得
         lDrive = Mid(App.AppPath, 1, 2)
-        objRPM = New ManagementClass("Win32_OperatingSystem")
-        objItems = objRPM.GetInstances()
+        objOsClass = New ManagementClass("Win32_OperatingSystem")
+        objItems = objOsClass.GetInstances()
         objLDisk = New ManagementObject("Win32_LogicalDisk=""" & lDrive & """")
         llngDiskSize = CType(objLDisk.Properties("Size").Value, ULong)
         llngFreeSpace = CType(objLDisk.Properties("FreeSpace").Value, ULong)
@@ -91,8 +91,8 @@ Public Class frmAbout
 
     End Sub
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim strTmp1 As String
-        Dim strTmp2 As String
+        Dim strServicePack As String
+        Dim strSysInfo As String
         Dim strTmpMegaUnit As String
 
         strTmpMegaUnit = "メガバイト"
@@ -132,7 +132,7 @@ Public Class frmAbout
         GetOsInfo()
 
         ' OSのサービスパック情報
-        strTmp1 = ""
+        strServicePack = ""
         Try
             regkey = Registry.LocalMachine.OpenSubKey( _
             "SOFTWARE\Microsoft\Windows NT\CurrentVersion", False)
@@ -140,9 +140,9 @@ Public Class frmAbout
             If Not regkey Is Nothing Then
                 ' A missing CSDVersion value gives an empty string, so no service pack text or
                 ' leading space is added.
-                strTmp1 = CStr(regkey.GetValue("CSDVersion", ""))
-                If strTmp1 <> "" Then
-                    strTmp1 = " " & strTmp1
+                strServicePack = CStr(regkey.GetValue("CSDVersion", ""))
+                If strServicePack <> "" Then
+                    strServicePack = " " & strServicePack
                 End If
                 regkey.Close()
             End If
@@ -151,29 +151,29 @@ Public Class frmAbout
         End Try
 
         ' マシン情報
-        strTmp2 = sOsName + vbCrLf & _
-                  "Version " + sOsVer + " (Build " + sOsBuild + ") " + strTmp1 + vbCrLf & _
+        strSysInfo = sOsName + vbCrLf & _
+                  "Version " + sOsVer + " (Build " + sOsBuild + ") " + strServicePack + vbCrLf & _
                   "Microsoft .NET Framework Version: " & sRuntimeVer + vbCrLf
 
         ' ".00" is how the format above renders zero, meaning the drive size could not be read.
         If sDiskSize = ".00" Then
-            strTmp2 = strTmp2 & vbCrLf & "ドライブ容量は取得できませんでした"
+            strSysInfo = strSysInfo & vbCrLf & "ドライブ容量は取得できませんでした"
         Else
-            strTmp2 = strTmp2 & vbCrLf & sCd & "ドライブ全容量 " & sDiskSize & strTmpMegaUnit
-            strTmp2 = strTmp2 & vbCrLf & sCd & "ドライブ空容量 " & sFreeSpace & strTmpMegaUnit
+            strSysInfo = strSysInfo & vbCrLf & sCd & "ドライブ全容量 " & sDiskSize & strTmpMegaUnit
+            strSysInfo = strSysInfo & vbCrLf & sCd & "ドライブ空容量 " & sFreeSpace & strTmpMegaUnit
         End If
 
-        strTmp2 = strTmp2 & vbCrLf & "全物理メモリ " & sMemSize & strTmpMegaUnit
-        strTmp2 = strTmp2 & vbCrLf & "利用可能物理メモリ " & sMemFreeSpace & strTmpMegaUnit
+        strSysInfo = strSysInfo & vbCrLf & "全物理メモリ " & sMemSize & strTmpMegaUnit
+        strSysInfo = strSysInfo & vbCrLf & "利用可能物理メモリ " & sMemFreeSpace & strTmpMegaUnit
 
-        strTmp2 = strTmp2 & vbCrLf & vbCrLf & "Copyright(c) solroNix(C) All rights reserved."
+        strSysInfo = strSysInfo & vbCrLf & vbCrLf & "Copyright(c) solroNix(C) All rights reserved."
 
         With lblSysInfo
             .Left = 0
             .Top = 60
             .Width = Me.Width
             .Height = 160
-            .Text = strTmp2
+            .Text = strSysInfo
         End With
 
     End Sub

@@ -425,19 +425,19 @@ Partial Public Class frmMain
 
         Dim NewTime As DateTime
         Dim SourceDate As DateTime
-        Dim ItemID As String
+        Dim ItemName As String
         Dim EditDate As DateTime
 
         With ListView1
             For Each Item As ListViewItem In ListView1.Items
-                ItemID = Item.Text
+                ItemName = Item.Text
                 ' Shifts are always calculated from column 3, not from column 4. Repeated changes
                 ' therefore do not add up.
                 SourceDate = CDate(Item.SubItems(3).Text) '取得時刻
                 EditDate = CDate(Item.SubItems(4).Text) '編集時刻
 
                 'バージョン情報を付与するファイルの場合は編集時刻を維持
-                If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemID)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemID)) = ".dll") Then
+                If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemName)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemName)) = ".dll") Then
                     NewTime = EditDate
                 Else
                     '取得時刻を基に日付をずらす
@@ -557,7 +557,7 @@ Partial Public Class frmMain
 
     Private Sub SetTday()
         Dim WorkDateTime As DateTime
-        Dim ItemID As String
+        Dim ItemName As String
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor ' マウスカーソルを砂時計にする
 
@@ -580,7 +580,7 @@ Partial Public Class frmMain
 
                     '変数初期化
                     WorkDateTime = Now
-                    ItemID = Item.Text
+                    ItemName = Item.Text
 
                     Dim SourceDate As DateTime
                     ' Column 4 is read here. Versioned .exe and .dll rows keep it, and every other
@@ -588,7 +588,7 @@ Partial Public Class frmMain
                     SourceDate = CDate(Item.SubItems(4).Text) '取得時刻
 
                     'バージョン情報を付与するファイルの場合の処理
-                    If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemID)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemID)) = ".dll") Then
+                    If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemName)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemName)) = ".dll") Then
 
                         WorkDateTime = SourceDate
 
@@ -610,7 +610,7 @@ Partial Public Class frmMain
     Private Sub SetFromFileTime()
         Dim BaseTime As DateTime
         Dim SourceDate As DateTime
-        Dim ItemID As String
+        Dim ItemName As String
         Dim WorkPathItem As String
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor ' マウスカーソルを砂時計にする
@@ -620,9 +620,9 @@ Partial Public Class frmMain
         If ListView1.SelectedItems.Count >= 1 Then 'アイテムが選択されている場合
 
             'クリック項目名の取得
-            ItemID = ListView1.FocusedItem.Text
+            ItemName = ListView1.FocusedItem.Text
             WorkSubPath = WorkPath & ListView1.FocusedItem.SubItems(1).Text
-            WorkPathItem = WorkSubPath & "\" & ItemID
+            WorkPathItem = WorkSubPath & "\" & ItemName
 
             Try
                 '作成日時
@@ -639,16 +639,16 @@ Partial Public Class frmMain
 
             End Try
 
-            Dim ItemID2 As String
+            Dim ItemName2 As String
             With ListView1
                 For Each Item As ListViewItem In ListView1.Items
                     '変数初期化
                     BaseTime = dateNewTime_1.Value
-                    ItemID2 = Item.Text
+                    ItemName2 = Item.Text
                     SourceDate = CDate(Item.SubItems(4).Text) '取得時刻
 
                     'バージョン情報を付与するファイルの場合の処理
-                    If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemID2)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemID2)) = ".dll") Then
+                    If chkUseVersion.Checked And (LCase$(IO.Path.GetExtension(ItemName2)) = ".exe" Or LCase$(IO.Path.GetExtension(ItemName2)) = ".dll") Then
 
                         BaseTime = SourceDate
 
